@@ -130,6 +130,94 @@ Partial Public Class Form0
         tbWalls.Rows.Add(drWall) ' insere o novo registro 
 
     End Sub
+    Private Sub Form0_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        initNodes()
+        initNodesStyle()
+        initWalls()
+        initWallsStyle()
+        initMat()
+        initMatStyle()
+
+        FrmCU = New FormTempCU
+        FrmRack = New FormTempRack
+        FrmZ = New FormTempZ
+        FrmIT = New FormTempIT
+        FrmAngle = New FormTempAngle
+        FrmRectAngle = New FormTempRetangular
+        FrmModelSec = New FormModeSelec2
+        frmLenLog = New FormLenLog
+        frmLenSingle = New FormLenSingle
+        frmNumericN = New FormNumericN
+        frmNumericMy = New FormNumericMy
+        frmNumericMz = New FormNumericMz
+        frmNumericB = New FormNumericB
+        FrmModeSelec2 = New FormModeSelec2
+
+        seccaoC()
+        If LeDados() Then GeraImagem2()
+
+    End Sub
+    Sub initNodes()
+        'cria uma nova tabela de dados
+        tbNodes = New DataTable
+        ' dá um nome à tabela
+        tbNodes.TableName = "tbNodes"
+        ' cria uma nova coluna Node
+        Dim column As New DataColumn("Node")
+        ' configura o tipo de dado da coluna
+        column.DataType = Type.GetType("System.Int16")
+        ' adiciona a coluna à tabela de dados
+        column.ReadOnly = True
+        tbNodes.Columns.Add(column)
+
+        column = New DataColumn("X")
+        column.DataType = Type.GetType("System.String")
+        ' configura o valor de coluna padrão.
+        column.DefaultValue = 0
+        ' adiciona a coluna à tabela de dados
+        tbNodes.Columns.Add(column)
+
+        column = New DataColumn("Y")
+        column.DataType = Type.GetType("System.String")
+        ' configura o valor de coluna padrão.
+        column.DefaultValue = 0
+        ' adiciona a coluna à tabela de dados
+        tbNodes.Columns.Add(column)
+
+    End Sub
+    Sub initNodesStyle()
+        Dim TableStyle1 As New DataGridTableStyle
+        Dim col0Style, col1Style, col2Style As DataGridTextBoxColumn
+
+        col0Style = New DataGridTextBoxColumn
+        col1Style = New DataGridTextBoxColumn
+        col2Style = New DataGridTextBoxColumn
+
+        TableStyle1.MappingName = "tbNodes"
+
+        col0Style.MappingName = "Node"
+        col0Style.HeaderText = "# Node"
+        col0Style.Width = 50
+
+        col1Style.MappingName = "X"
+        col1Style.HeaderText = "X"
+        col1Style.Alignment = HorizontalAlignment.Center
+        col1Style.Width = 70
+
+        col2Style.MappingName = "Y"
+        col2Style.HeaderText = "Y"
+        col2Style.Alignment = HorizontalAlignment.Center
+        col2Style.Width = 70
+
+        TableStyle1.GridColumnStyles.Add(col0Style)
+        TableStyle1.GridColumnStyles.Add(col1Style)
+        TableStyle1.GridColumnStyles.Add(col2Style)
+
+        DataGrid1.TableStyles.Add(TableStyle1)
+
+        DataGrid1.DataSource = tbNodes
+    End Sub
     Sub initMat()
 
         'cria uma nova tabela de dados
@@ -469,6 +557,59 @@ Partial Public Class Form0
         tbWalls.Rows.Add(drWall) ' insere o novo registro 
 
 
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+
+        If FrmCU.ShowDialog = DialogResult.OK Then
+
+            Dim bw As Double, inw As Double, bf As Double, inf As Double, bl As Double, inl As Double
+            Dim t As Double, teta As Double
+            bw = FormTempCU.bw
+            inw = FormTempCU.inw
+            bf = FormTempCU.bf
+            inf = FormTempCU.inf
+            bl = FormTempCU.bl
+            inl = FormTempCU.inl
+            t = FormTempCU.t
+            teta = FormTempCU.teta * Math.PI / 180
+
+            tbNodes.Clear()
+            tbWalls.Clear()
+
+            ' Both flanges point to +x from the web at x = 0; without lips the section is a U.
+            If bl <> 0 Then
+                tbNodesAddRow(1, bf + bl * System.Math.Cos(teta), bw - bl * System.Math.Sin(teta))
+                tbNodesAddRow(2, bf, bw)
+                tbNodesAddRow(3, 0, bw)
+                tbNodesAddRow(4, 0, 0)
+                tbNodesAddRow(5, bf, 0)
+                tbNodesAddRow(6, bf + bl * System.Math.Cos(teta), bl * System.Math.Sin(teta))
+
+                tbWallsAddRow(1, 1, 2, 0, 1, CShort(inl), t)
+                tbWallsAddRow(2, 2, 3, 0, 1, CShort(inf), t)
+                tbWallsAddRow(3, 3, 4, 0, 1, CShort(inw), t)
+                tbWallsAddRow(4, 4, 5, 0, 1, CShort(inf), t)
+                tbWallsAddRow(5, 5, 6, 0, 1, CShort(inl), t)
+            Else
+                tbNodesAddRow(1, bf, bw)
+                tbNodesAddRow(2, 0, bw)
+                tbNodesAddRow(3, 0, 0)
+                tbNodesAddRow(4, bf, 0)
+
+                tbWallsAddRow(1, 1, 2, 0, 1, CShort(inf), t)
+                tbWallsAddRow(2, 2, 3, 0, 1, CShort(inw), t)
+                tbWallsAddRow(3, 3, 4, 0, 1, CShort(inf), t)
+            End If
+
+            If LeDados() Then GeraImagem2()
+
+        End If
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If LeDados() Then GeraImagem2()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

@@ -257,6 +257,14 @@ Partial Public Class Form0
     Private Sub cbMat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbMat.CheckedChanged
         If LeDados() Then GeraImagem2()
     End Sub
+    Private Sub cbNodes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbNodes.CheckedChanged
+        ' The designer checks this box before the load creates the tables.
+        If tbNodes Is Nothing Then Exit Sub
+        If LeDados() Then GeraImagem2()
+    End Sub
+    Private Sub cbInodes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbInodes.CheckedChanged
+        If LeDados() Then GeraImagem2()
+    End Sub
 
 
     Private Sub rbMD2SS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbMD2SS.CheckedChanged

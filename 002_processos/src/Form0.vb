@@ -357,7 +357,7 @@ Partial Public Class Form0
     Dim Out2() As String
     Dim EspList As ArrayList
     Dim NTC As Int16
-    Dim FrmModelSec As FormModelSelect
+    Dim FrmModelSec As FormModeSelec2
     Dim frmLenSingle As FormLenSingle
     Dim frmLenLog As FormLenLog
     Dim FigsTXT() As String
@@ -400,6 +400,7 @@ Partial Public Class Form0
     ''' instance.
     ''' </summary>
     Public Shared ntList2() As Short
+    Public Shared FTModeSel2 As Boolean
     Dim NXL As Short
     Dim tbXL() As Double
     Dim XLInd As Short

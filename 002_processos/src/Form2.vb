@@ -36,7 +36,7 @@ Public Class Form2
         FrmModelSec.ShowDialog()
     End Sub
 
-    Private FrmModelSec As New FormModelSelect
+    Private FrmModelSec As New FormModeSelec2
 
     ''' <summary>
     ''' Reads nt from the first line. LeOut2 needs nt, so this must run first. On any error only a

@@ -1,0 +1,99 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the program as a user does: in its output folder, clicking through the controls' own
+''' Click events, filling the dialogs that the code opens and closing its message boxes, whose
+''' texts are kept in Messages.
+''' </summary>
+Public Module Ui
+    Public Messages As New List(Of String)
+    Private Answers As New Queue(Of Action(Of Form))
+    Private Busy As Boolean
+
+    ''' <summary>The program's output folder, the working folder it runs in.</summary>
+    Public Function ProgramDir() As String
+        Dim bin As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Return Path.GetFullPath(Path.Combine(bin.FullName, "..", "..", "..", "..", "002_processos", "src", "bin", bin.Parent.Name, "net48"))
+    End Function
+
+    ''' <summary>A main window, loaded as at the start, in the program's folder.</summary>
+    Public Function MainWindow() As Form0
+        Directory.SetCurrentDirectory(ProgramDir())
+        Messages.Clear()
+        Dim frm As New Form0()
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    Public Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Sets the named text boxes of a form, "name=value" each.</summary>
+    Public Sub Fill(ByVal frm As Form, ByVal ParamArray values() As String)
+        For Each v As String In values
+            frm.Controls.Find(v.Split("="c)(0), True)(0).Text = v.Substring(v.IndexOf("="c) + 1)
+        Next
+    End Sub
+
+    Public Function Ok(ByVal ParamArray values() As String) As Action(Of Form)
+        Return Sub(frm)
+                   Fill(frm, values)
+                   Click(frm.AcceptButtonOr("OK"))
+               End Sub
+    End Function
+
+    Public Function ButtonText(ByVal text As String) As Action(Of Form)
+        Return Sub(frm) Click(frm.AcceptButtonOr(text))
+    End Function
+
+    <System.Runtime.CompilerServices.Extension()>
+    Public Function AcceptButtonOr(ByVal frm As Form, ByVal text As String) As Control
+        Return AllControls(frm).First(Function(c) TypeOf c Is Button AndAlso c.Text = text)
+    End Function
+
+    Public Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    ''' <summary>
+    ''' Runs act. Each dialog that opens meanwhile gets the next answer; each message box is
+    ''' closed and its text kept.
+    ''' </summary>
+    Public Sub WithDialogs(ByVal act As Action, ByVal ParamArray answers() As Action(Of Form))
+        Ui.Answers = New Queue(Of Action(Of Form))(answers)
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, AddressOf Tick
+        tm.Start()
+        Try
+            act()
+        Finally
+            tm.Stop()
+            tm.Dispose()
+        End Try
+    End Sub
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+        For Each f As Form In open
+            If f.GetType().Name.Contains("MessageBox") Then
+                Messages.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance) _
+                    .Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f)))))
+                f.Close()
+                Return
+            End If
+        Next
+        If Busy Or Answers.Count = 0 Then Return
+        Dim dialog As Form = open.LastOrDefault(Function(f) f.Modal)
+        If dialog Is Nothing Then Return
+        Busy = True
+        Try
+            Answers.Dequeue()(dialog)
+        Finally
+            Busy = False
+        End Try
+    End Sub
+End Module
