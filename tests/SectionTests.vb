@@ -1,26 +1,121 @@
 Public Class SectionTests
 
+    Private Shared Function Nodes(ByVal frm As Form0) As String
+        Return String.Join("|", CType(frm.DataGrid1.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) r("X") & " " & r("Y")))
+    End Function
+
+    Private Shared Function Walls(ByVal frm As Form0) As String
+        Return String.Join("|", CType(frm.DataGrid2.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray.Skip(1))))
+    End Function
+
+    Private Shared Function Png(ByVal img As Image) As Byte()
+        Dim ms As New MemoryStream()
+        img.Save(ms, Imaging.ImageFormat.Png)
+        Return ms.ToArray()
+    End Function
+
     <Fact>
     Public Sub MainWindowLoadsThePresetCSection()
         Dim frm As Form0 = MainWindow()
-        Dim nodes As DataTable = frm.DataGrid1.DataSource
-        Dim walls As DataTable = frm.DataGrid2.DataSource
-        Assert.Equal(6, nodes.Rows.Count)
-        Assert.Equal("11.2", nodes.Rows(0)("Y"))
-        Assert.Equal(5, walls.Rows.Count)
+        Assert.Equal("9 11.2|9 12|0 12|0 0|9 0|9 0.8", Nodes(frm))
+        Assert.Equal("1 2 0 1 0 0.1|2 3 0 1 3 0.1|3 4 0 1 4 0.1|4 5 0 1 3 0.1|5 6 0 1 0 0.1", Walls(frm))
         Assert.Equal(1, CType(frm.DataGrid3.DataSource, DataTable).Rows.Count)
         Assert.NotNull(frm.PictureBox1.Image)
         frm.Close()
     End Sub
 
     <Fact>
-    Public Sub LeDadosRefusesAWallNamingAMissingNode()
+    Public Sub PlotSectionRefusesAWallNamingAMissingNode()
         Dim frm As Form0 = MainWindow()
         Dim picture As Image = frm.PictureBox1.Image
         CType(frm.DataGrid2.DataSource, DataTable).Rows(4)("NodeJ") = 9
         WithDialogs(Sub() Click(frm.Button1))
         Assert.Contains(Messages, Function(m) m.Contains("Wall 5 names a node"))
         Assert.Same(picture, frm.PictureBox1.Image)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CUTemplateBuildsLippedAndPlainSections()
+        Dim frm As Form0 = MainWindow()
+        WithDialogs(Sub() Click(frm.Button2), Ok("tbbw=10", "tbinw=2", "tbbf=5", "tbinf=1", "tbbl=1", "tbinl=0", "tbt=0,2", "tbTeta=90"))
+        Assert.Equal("5 9|5 10|0 10|0 0|5 0|5 1", Nodes(frm))
+        Assert.Equal("1 2 0 1 0 0.2|2 3 0 1 1 0.2|3 4 0 1 2 0.2|4 5 0 1 1 0.2|5 6 0 1 0 0.2", Walls(frm))
+        WithDialogs(Sub() Click(frm.Button2), Ok("tbbl=0"))
+        Assert.Equal("5 10|0 10|0 0|5 0", Nodes(frm))
+        Assert.Equal(3, CType(frm.DataGrid2.DataSource, DataTable).Rows.Count)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TemplateDialogKeepsAnEmptyFieldOpen()
+        Dim frm As Form0 = MainWindow()
+        WithDialogs(Sub() Click(frm.Button4), Ok("tbbw=10", "tbinw=0", "tbbf=4", "tbinf=0", "tbbl=", "tbinl=0", "tbt=0.1"), ButtonText("Cancel"))
+        Assert.Contains(Messages, Function(m) m.Contains("numeric value of bl"))
+        Assert.Equal("9 11.2|9 12|0 12|0 0|9 0|9 0.8", Nodes(frm))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RackZITAngleAndPlateTemplates()
+        Dim frm As Form0 = MainWindow()
+        WithDialogs(Sub() Click(frm.Button3), Ok("tbbw=10", "tbinw=0", "tbbf=4", "tbinf=0", "tbblo=1", "tbinlo=0", "tbbli=2", "tbinli=0", "tbt=0,1", "tbTeta1=90", "tbTeta2=0"))
+        Assert.Equal("5 8|4 8|4 10|0 10|0 0|4 0|4 2|5 2", Nodes(frm))
+        WithDialogs(Sub() Click(frm.Button4), Ok("tbbw=10", "tbinw=0", "tbbf=4", "tbinf=0", "tbbl=1", "tbinl=0", "tbt=0,1", "tbTeta=90"))
+        Assert.Equal("-4 9|-4 10|0 10|0 0|4 0|4 1", Nodes(frm))
+        WithDialogs(Sub() Click(frm.Button13), Ok("tbbw=10", "tbinw=0", "tbbf1=6", "tbinf1=0", "tbbf2=4", "tbinf2=0", "tbtw=0,2", "tbtf1=0,3", "tbtf2=0,3"))
+        Assert.Equal("3 10|0 10|0 0|2 0|-3 10|-2 0", Nodes(frm))
+        Assert.EndsWith("2 5 1 1 0 0.3|3 6 1 1 0 0.3", Walls(frm))
+        WithDialogs(Sub() Click(frm.Button14), Ok("tbh=5", "tbinh=1", "tbb=3", "tbinb=0", "tbt=0,1"))
+        Assert.Equal("0 5|0 0|3 0", Nodes(frm))
+        WithDialogs(Sub() Click(frm.Button15), Ok("tbb=8", "tbinb=2", "tbt=0,5"))
+        Assert.Equal("0 4|0 -4", Nodes(frm))
+        Assert.Equal("1 2 0 1 2 0.5", Walls(frm))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MaterialDialogSetsOneIsotropicMaterial()
+        Dim frm As Form0 = MainWindow()
+        WithDialogs(Sub() Click(frm.Button10), Ok("TextBox1=", "TextBox2=0.25", "TextBox3=7.85E-08"), Ok("TextBox1=20000"))
+        Assert.Contains(Messages, Function(m) m.Contains("value of E"))
+        Dim mat As DataRow = CType(frm.DataGrid3.DataSource, DataTable).Rows(0)
+        Assert.Equal("20000 20000 0.25 0.25 8000 7.85E-08", String.Join(" ", mat.ItemArray.Skip(1)))
+        Assert.True(frm.DataGrid3.ReadOnly)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ResetButtonsClearTheirTables()
+        Dim frm As Form0 = MainWindow()
+        Click(frm.Button5)
+        Click(frm.Button6)
+        Click(frm.Button12)
+        Assert.Equal(0, CType(frm.DataGrid1.DataSource, DataTable).Rows.Count)
+        Assert.Equal(0, CType(frm.DataGrid2.DataSource, DataTable).Rows.Count)
+        Assert.Equal(0, CType(frm.DataGrid3.DataSource, DataTable).Rows.Count)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EachPlotOptionChangesTheDrawing()
+        Dim frm As Form0 = MainWindow()
+        Click(frm.Button1)
+        Dim plain As Byte() = Png(frm.PictureBox1.Image)
+        For Each cb As CheckBox In {frm.cbAxis, frm.cbNumbers, frm.cbOrders, frm.cbMat, frm.cbNodes, frm.cbInodes}
+            cb.Checked = Not cb.Checked
+            Assert.NotEqual(plain, Png(frm.PictureBox1.Image))
+            cb.Checked = Not cb.Checked
+            Assert.Equal(plain, Png(frm.PictureBox1.Image))
+        Next
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CopyHandsTheSectionPictureToTheClipboard()
+        ' Mono's clipboard keeps no images; the copy must still take the drawn picture.
+        Dim frm As Form0 = MainWindow()
+        Assert.Null(Record.Exception(Sub() Click(frm.Button11)))
         frm.Close()
     End Sub
 

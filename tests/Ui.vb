@@ -89,11 +89,16 @@ Public Module Ui
         If Busy Or Answers.Count = 0 Then Return
         Dim dialog As Form = open.LastOrDefault(Function(f) f.Modal)
         If dialog Is Nothing Then Return
+        ' Answered from the message queue, not inside the tick, so that the timer goes on closing
+        ' the message boxes the answer opens.
+        Dim answer As Action(Of Form) = Answers.Dequeue()
         Busy = True
-        Try
-            Answers.Dequeue()(dialog)
-        Finally
-            Busy = False
-        End Try
+        dialog.BeginInvoke(Sub()
+                               Try
+                                   answer(dialog)
+                               Finally
+                                   Busy = False
+                               End Try
+                           End Sub)
     End Sub
 End Module
