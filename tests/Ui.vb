@@ -86,9 +86,14 @@ Public Module Ui
                 Return
             End If
         Next
-        If Busy Or Answers.Count = 0 Then Return
+        If Busy Then Return
         Dim dialog As Form = open.LastOrDefault(Function(f) f.Modal)
         If dialog Is Nothing Then Return
+        If Answers.Count = 0 Then
+            Messages.Add("Unanswered dialog: " & dialog.Text)
+            dialog.Close()
+            Return
+        End If
         ' Answered from the message queue, not inside the tick, so that the timer goes on closing
         ' the message boxes the answer opens.
         Dim answer As Action(Of Form) = Answers.Dequeue()

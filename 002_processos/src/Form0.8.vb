@@ -763,18 +763,18 @@ Partial Public Class Form0
     Private Sub Button38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
         'caixa interativa com os dados do esforço My
         Dim ret As Integer
-        ' For CF, CC and CS supports, tbMy_1 is locked at "0.0". For CC, tbMy2 is locked as well.
+        ' For CF, CC and CS supports, tbMy_1 is locked at "0", a number in any culture. For CC, tbMy2 is locked as well.
         ' The stored values change only when the dialog returns a nonzero result.
         If rbMD2CF.Checked Or rbMD2CC.Checked Or rbMD2CS.Checked Then
             frmNumericMy.tbMy_1.Enabled = False
-            frmNumericMy.tbMy_1.Text = "0.0"
+            frmNumericMy.tbMy_1.Text = "0"
         Else
             frmNumericMy.tbMy_1.Enabled = True
 
         End If
         If rbMD2CC.Checked Then
             frmNumericMy.tbMy2.Enabled = False
-            frmNumericMy.tbMy2.Text = "0.0"
+            frmNumericMy.tbMy2.Text = "0"
         Else
             frmNumericMy.tbMy2.Enabled = True
         End If
@@ -807,13 +807,13 @@ Partial Public Class Form0
         ' Same rule as the My dialog, driven by the rbMD3 buttons.
         If rbMD3CF.Checked Or rbMD3CC.Checked Or rbMD3CS.Checked Then
             frmNumericMz.tbMz1.Enabled = False
-            frmNumericMz.tbMz1.Text = "0.0"
+            frmNumericMz.tbMz1.Text = "0"
         Else
             frmNumericMz.tbMz1.Enabled = True
         End If
         If rbMD3CC.Checked Then
             frmNumericMz.tbMz2.Enabled = False
-            frmNumericMz.tbMz2.Text = "0.0"
+            frmNumericMz.tbMz2.Text = "0"
         Else
             frmNumericMz.tbMz2.Enabled = True
         End If

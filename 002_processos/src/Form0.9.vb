@@ -173,6 +173,8 @@ Partial Public Class Form0
             ' Clone gives ntList2 its own array of Short values, so changes to ntList2 do not
             ' reach ntList.
             ntList2 = ntList.Clone
+            ' The GBT Modes dialog opens next time with this selection.
+            FTModeSel2 = True
             CalcXL()
 
             LeOut4()
