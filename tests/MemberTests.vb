@@ -1,11 +1,5 @@
 Public Class MemberTests
 
-    Private Shared Function Png(ByVal img As Image) As Byte()
-        Dim ms As New MemoryStream()
-        img.Save(ms, Imaging.ImageFormat.Png)
-        Return ms.ToArray()
-    End Function
-
     ''' <summary>The main window on tab 3, modes 2 to 5 selected for the member analysis.</summary>
     Public Shared Function OnMemberTab() As Form0
         Dim frm As Form0 = CrossSectionTests.Analysed()

@@ -8,12 +8,6 @@ Public Class SectionTests
         Return String.Join("|", CType(frm.DataGrid2.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray.Skip(1))))
     End Function
 
-    Private Shared Function Png(ByVal img As Image) As Byte()
-        Dim ms As New MemoryStream()
-        img.Save(ms, Imaging.ImageFormat.Png)
-        Return ms.ToArray()
-    End Function
-
     <Fact>
     Public Sub MainWindowLoadsThePresetCSection()
         Dim frm As Form0 = MainWindow()

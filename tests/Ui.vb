@@ -28,6 +28,13 @@ Public Module Ui
         Return frm
     End Function
 
+    ''' <summary>A picture as PNG bytes, to compare drawings.</summary>
+    Public Function Png(ByVal img As Image) As Byte()
+        Dim ms As New MemoryStream()
+        img.Save(ms, Imaging.ImageFormat.Png)
+        Return ms.ToArray()
+    End Function
+
     Public Sub Click(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
