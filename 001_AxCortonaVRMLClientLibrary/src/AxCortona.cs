@@ -239,6 +239,7 @@ namespace AxCortonaVRMLClientLibrary {
             this.timeStamp = timeStamp;
         }
     }
+
     public class _CortonaEvents_MouseDownEvent
     {
         
