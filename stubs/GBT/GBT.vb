@@ -270,13 +270,9 @@ Module GBT
         Dim mx As Double = 0
         For n As Integer = 0 To NX.Count - 1
             v(n) = tb(k, n)
-            mx = Math.Max(mx, Math.Abs(v(n)))
+            ' In-plane shapes are scaled by the largest displacement, not the largest component.
+            mx = Math.Max(mx, If(tb Is U, Math.Abs(v(n)), Math.Sqrt(VX(k, n) ^ 2 + VY(k, n) ^ 2)))
         Next
-        If tb Is VX Or tb Is VY Then
-            For n As Integer = 0 To NX.Count - 1
-                mx = Math.Max(mx, Math.Sqrt(VX(k, n) ^ 2 + VY(k, n) ^ 2))
-            Next
-        End If
         Return v.Select(Function(d) Div(d, mx)).ToArray()
     End Function
 
