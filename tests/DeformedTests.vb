@@ -20,7 +20,7 @@ Public Class DeformedTests
         Dim pictures As New List(Of Image)
         Dim look As Action(Of Form) = Sub(f)
                                           pictures.Add(CType(f, FormOut2D).PictureBox1.Image)
-                                          Click(f.AcceptButtonOr("Copy"))
+                                          Click(f.ButtonWithText("Copy"))
                                           f.Close()
                                       End Sub
         WithDialogs(Sub() Click(frm.Button57), look)

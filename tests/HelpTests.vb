@@ -6,7 +6,7 @@ Public Class HelpTests
         Dim shown As New List(Of String)
         Dim read As Action(Of Form) = Sub(f)
                                           shown.Add(f.Text & ": " & CType(f, FormHelp).TextBox1.Text.Split(ControlChars.Cr)(0))
-                                          Click(f.AcceptButtonOr("Close"))
+                                          Click(f.ButtonWithText("Close"))
                                       End Sub
         For Each b As Button In {frm.Button9, frm.Button7, frm.Button8, frm.Button70, frm.Button30, frm.Button28, frm.Button71,
                                  frm.Button72, frm.Button32, frm.Button33, frm.Button45, frm.Button34, frm.Button61, frm.Button35,

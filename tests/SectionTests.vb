@@ -44,7 +44,7 @@ Public Class SectionTests
     <Fact>
     Public Sub TemplateDialogKeepsAnEmptyFieldOpen()
         Dim frm As Form0 = MainWindow()
-        WithDialogs(Sub() Click(frm.Button4), Ok("tbbw=10", "tbinw=0", "tbbf=4", "tbinf=0", "tbbl=", "tbinl=0", "tbt=0.1"), ButtonText("Cancel"))
+        WithDialogs(Sub() Click(frm.Button4), Ok("tbbw=10", "tbinw=0", "tbbf=4", "tbinf=0", "tbbl=", "tbinl=0", "tbt=0.1"), Press("Cancel"))
         Assert.Contains(Messages, Function(m) m.Contains("numeric value of bl"))
         Assert.Equal("9 11.2|9 12|0 12|0 0|9 0|9 0.8", Nodes(frm))
         frm.Close()

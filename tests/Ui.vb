@@ -49,16 +49,16 @@ Public Module Ui
     Public Function Ok(ByVal ParamArray values() As String) As Action(Of Form)
         Return Sub(frm)
                    Fill(frm, values)
-                   Click(frm.AcceptButtonOr("OK"))
+                   Click(frm.ButtonWithText("OK"))
                End Sub
     End Function
 
-    Public Function ButtonText(ByVal text As String) As Action(Of Form)
-        Return Sub(frm) Click(frm.AcceptButtonOr(text))
+    Public Function Press(ByVal text As String) As Action(Of Form)
+        Return Sub(frm) Click(frm.ButtonWithText(text))
     End Function
 
     <System.Runtime.CompilerServices.Extension()>
-    Public Function AcceptButtonOr(ByVal frm As Form, ByVal text As String) As Control
+    Public Function ButtonWithText(ByVal frm As Form, ByVal text As String) As Control
         Return AllControls(frm).First(Function(c) TypeOf c Is Button AndAlso c.Text = text)
     End Function
 
