@@ -103,6 +103,24 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub VibrationAnalysisShowsFrequencies()
+        Dim frm As Form0 = MainWindow()
+        frm.rbVibAna.Checked = True
+        Click(frm.Button16)
+        frm.tbModVals.Text = "1 2 3 5 9"
+        Click(frm.Button31)
+        frm.tbLength.Text = "20 40 80 160"
+        frm.tbNsm.Text = "2"
+        Click(frm.Button60)
+        Assert.Equal(3, frm.TabControl1.SelectedIndex)
+        Assert.NotNull(frm.PictureBox4.Image)
+        Assert.NotNull(frm.PictureBox5.Image)
+        Assert.Equal("Results of vibration analysis of member with L = 20 (Mode 1):", frm.lbString1.Text)
+        Assert.StartsWith("Vibration analysis: w = ", frm.lbString2.Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub ResultsAreBrowsedByLengthAndCurve()
         Dim frm As Form0 = WithResults()
         Dim first As String = frm.lbString2.Text

@@ -7,8 +7,9 @@
 ' properties (the shear centre is taken at the centroid); one deformation mode per node (axial,
 ' two translations, rotation about the centroid, then a normal bulge at one node each); diagonal
 ' matrices, each entry an integral of its mode shape over the walls; and for each length L and
-' mode k the load P = (pi^2 C/L^2 + D + B L^2/pi^2) / X. Output numbers use '.' and lines end in
-' CR LF, as the program's readers split on CR.
+' mode k the load P = (pi^2 C/L^2 + D + B L^2/pi^2) / X, or, for a vibration analysis, the
+' frequency w = sqrt((C k^4 + D k^2 + B) / (Xs1 + Xs2 k^2)), k = pi/L. Output numbers use '.' and
+' lines end in CR LF, as the program's readers split on CR.
 Module GBT
     ReadOnly Inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
     ReadOnly GaussS() As Double = {(1 - Math.Sqrt(0.6)) / 2, 0.5, (1 + Math.Sqrt(0.6)) / 2}
@@ -351,10 +352,14 @@ Module GBT
 
     Function P(ByVal mode As Integer, ByVal len As Double) As Double
         Dim k As Integer = mode - 1
+        If Analysis = 2 Then
+            Dim q As Double = Math.PI / len
+            Return Math.Sqrt((Diag(k, 0) * q ^ 4 + Diag(k, 2) * q ^ 2 + Diag(k, 1)) / (Diag(k, 7) + Diag(k, 8) * q ^ 2))
+        End If
         Return (Math.PI ^ 2 * Diag(k, 0) / len ^ 2 + Diag(k, 2) + Diag(k, 1) * len ^ 2 / Math.PI ^ 2) / Diag(k, 9)
     End Function
 
-    ' The selected modes that the load makes critical, lowest load first.
+    ' The selected modes that the load makes critical (with mass, in a vibration), lowest first.
     Function Ranking(ByVal len As Double) As List(Of Integer)
         Return Sel.Where(Function(m) Diag(m - 1, 9) > 0).OrderBy(Function(m) P(m, len)).ToList()
     End Function
