@@ -37,6 +37,37 @@ Public Class DeformedTests
     End Sub
 
     <Fact>
+    Public Sub TwoDPlotFitsASectionAwayFromTheOrigin()
+        Dim frm As Form0 = MainWindow()
+        For Each r As DataRow In CType(frm.DataGrid1.DataSource, DataTable).Rows
+            r("X") = CStr(CInt(r("X")) + 100)
+        Next
+        Click(frm.Button16)
+        frm.tbModVals.Text = "2 3 4 5"
+        Click(frm.Button31)
+        frm.tbLength.Text = "10 100 1000"
+        Click(frm.Button60)
+        Dim minX As Double
+        WithDialogs(Sub() Click(frm.Button57), Sub(f)
+                                                    minX = CType(f, FormOut2D).LimsDef()(1)
+                                                    f.Close()
+                                                End Sub)
+        Assert.InRange(minX, 90, 110)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TwoDPlotWithoutItsOutputFileClosesAfterTheMessage()
+        Directory.SetCurrentDirectory(ProgramDir())
+        Messages.Clear()
+        File.Delete("calc/out5.txt")
+        Dim shown As DialogResult
+        WithDialogs(Sub() shown = New FormOut2D().ShowDialog())
+        Assert.Equal({"Error, can't read output files"}, Messages.Select(Function(m) m.Substring(0, Math.Min(m.Length, 30))))
+        Assert.Equal(DialogResult.Cancel, shown)
+    End Sub
+
+    <Fact>
     Public Sub ThreeDPlotWritesBothVrmlScenes()
         Dim frm As Form0 = MemberTests.WithResults()
         frm.GeraImp4(3)

@@ -56,7 +56,8 @@ Public Class MemberTests
         Next
         WithDialogs(Sub() Click(frm.Button39), Ok("tbN=x"), Ok("tbN=2,5", "tbnx=0"))
         WithDialogs(Sub() Click(frm.Button38), Ok("tbMy2=3", "tbPy=0", "tbQy=0", "tbA=0"))
-        WithDialogs(Sub() Click(frm.Button37), Ok("tbMz1=0", "tbMz2=4", "tbPz=0", "tbQz=0", "tbA=0"))
+        ' The Mz values are accepted with Enter.
+        WithDialogs(Sub() Click(frm.Button37), Enter("tbMz1=0", "tbMz2=4", "tbPz=0", "tbQz=0", "tbA=0"))
         WithDialogs(Sub() Click(frm.Button40), Ok("tbB=y"), Ok("tbB=1,5"))
         Click(frm.Button46)
         pictures.Add(Png(frm.PictureBox3.Image))
@@ -99,6 +100,38 @@ Public Class MemberTests
         Assert.StartsWith("P", frm.lbP1.Text)
         Assert.EndsWith(" = 100", frm.lbP1.Text)
         Assert.Equal("Oth = 0", frm.lbOth.Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AFailedSolverRunLeavesTheMemberTab()
+        Dim frm As Form0 = OnMemberTab()
+        frm.tbLength.Text = "10 100 1000"
+        Dim gbt As String = Path.Combine(ProgramDir(), "calc", "GBT.exe")
+        File.Move(gbt, gbt & ".off")
+        Try
+            WithDialogs(Sub() Click(frm.Button60))
+        Finally
+            File.Move(gbt & ".off", gbt)
+        End Try
+        Assert.Equal({"Error, can't run GBT.exe"}, Messages.Select(Function(m) m.Substring(0, Math.Min(m.Length, 24))))
+        Assert.Equal(2, frm.TabControl1.SelectedIndex)
+        Assert.Equal(ProgramDir(), Directory.GetCurrentDirectory())
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FigureValuesWithABareLeadingDotKeepTheirPlace()
+        Dim frm As Form0 = MainWindow()
+        Dim figs As String = File.ReadAllText("calc/figs.txt")
+        Try
+            File.WriteAllText("calc/figs.txt", "1" & vbCrLf & "0 .5 3" & vbCrLf & "-.5 1 3" & vbCrLf)
+            frm.LeFigs()
+            Dim fig(,) As Double = frm.leFig(0)
+            Assert.Equal({0, 0.5, 3, -0.5, 1, 3}, {fig(0, 0), fig(0, 1), fig(0, 2), fig(1, 0), fig(1, 1), fig(1, 2)})
+        Finally
+            File.WriteAllText("calc/figs.txt", figs)
+        End Try
         frm.Close()
     End Sub
 
@@ -155,6 +188,8 @@ Public Class MemberTests
         frm.tbLmin.Text = "20" : frm.tbLmax.Text = "500" : frm.tbPBMin.Text = "1" : frm.tbPBMax.Text = "5000"
         Click(frm.Button62) : keep()
         Assert.Equal(pictures.Count, pictures.Distinct().Count())
+        ' The diagram's log-log form labels every decade of its vertical axis.
+        Assert.Null(Record.Exception(Sub() frm.GeraDiag(2)))
         Assert.Null(Record.Exception(Sub()
                                          Click(frm.Button68)
                                          Click(frm.Button69)

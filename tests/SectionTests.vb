@@ -80,6 +80,27 @@ Public Class SectionTests
     End Sub
 
     <Fact>
+    Public Sub DotDecimalCultureReadsDotsAsDecimals()
+        ' As on a system whose culture writes a dot as decimal mark and a comma between thousands.
+        InCulture("en-US", Sub()
+                               Dim frm As Form0 = MainWindow()
+                               Click(frm.Button16)
+                               Assert.Equal("3.16", frm.LBA.Text)
+                               WithDialogs(Sub() Click(frm.Button10), Ok("TextBox1=20000", "TextBox2=0.25", "TextBox3=7.85E-08"))
+                               Assert.Equal("8000", CType(frm.DataGrid3.DataSource, DataTable).Rows(0)("Gxs"))
+                               WithDialogs(Sub() Click(frm.Button2), Ok("tbbw=10", "tbinw=0", "tbbf=4.5", "tbinf=0", "tbbl=0", "tbinl=0", "tbt=0.2", "tbTeta=90"))
+                               Assert.Equal("4.5 10|0 10|0 0|4.5 0", Nodes(frm))
+                               Click(frm.Button16)
+                               frm.tbModVals.Text = "2 3"
+                               Click(frm.Button31)
+                               frm.tbLength.Text = "10.5 100 1000"
+                               Click(frm.Button60)
+                               Assert.Equal("10.5", frm.LBLenSel.Text)
+                               frm.Close()
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ResetButtonsClearTheirTables()
         Dim frm As Form0 = MainWindow()
         Click(frm.Button5)

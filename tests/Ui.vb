@@ -53,6 +53,25 @@ Public Module Ui
                End Sub
     End Function
 
+    ''' <summary>Fills the named text boxes and presses Enter in the dialog.</summary>
+    Public Function Enter(ByVal ParamArray values() As String) As Action(Of Form)
+        Return Sub(frm)
+                   Fill(frm, values)
+                   GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Keys.Enter})
+               End Sub
+    End Function
+
+    ''' <summary>Runs act in the named culture, as on a system set to it.</summary>
+    Public Sub InCulture(ByVal name As String, ByVal act As Action)
+        Dim was As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            act()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = was
+        End Try
+    End Sub
+
     Public Function Press(ByVal text As String) As Action(Of Form)
         Return Sub(frm) Click(frm.ButtonWithText(text))
     End Function

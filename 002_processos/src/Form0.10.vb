@@ -90,23 +90,23 @@ Partial Public Class Form0
         m = LimsGraf(matG)
         ReDim s1(CInt(matG1.GetLength(0) / 2 - 1))
         ReDim ball(matG1.GetLength(0) - 1)
-        ' Typed values use a dot, which is swapped for a comma before CDbl parses with the current
-        ' culture. In log modes the typed values are real units and are turned into exponents
+        ' Typed values use a dot, which is swapped for the culture's decimal mark before CDbl parses
+        ' with the current culture. In log modes the typed values are real units and are turned into exponents
         ' here.
         If CBChangeLimits.Checked = True Then
             If tipoEsc >= 1 Then
-                xmax = Log10(CDbl(tbLmax.Text.Replace(".", ",")))
+                xmax = Log10(CDbl(tbLmax.Text.Replace(".", DecimalMark())))
             Else
-                xmax = CDbl(tbLmax.Text.Replace(".", ","))
+                xmax = CDbl(tbLmax.Text.Replace(".", DecimalMark()))
             End If
         Else
             xmax = m(0)
         End If
         If CBChangeLimits.Checked = True Then
             If tipoEsc >= 1 Then
-                xmin = Log10(CDbl(tbLmin.Text.Replace(".", ",")))
+                xmin = Log10(CDbl(tbLmin.Text.Replace(".", DecimalMark())))
             Else
-                xmin = CDbl(tbLmin.Text.Replace(".", ","))
+                xmin = CDbl(tbLmin.Text.Replace(".", DecimalMark()))
             End If
         Else
             ' Without manual limits, a linear x axis starts at zero rather than at the data
@@ -120,11 +120,11 @@ Partial Public Class Form0
 
         If CBChangeLimits.Checked = True Then
             If tipoEsc <= 1 Then
-                ymax = CDbl(tbPBMax.Text.Replace(".", ","))
-                ymin = CDbl(tbPBMin.Text.Replace(".", ","))
+                ymax = CDbl(tbPBMax.Text.Replace(".", DecimalMark()))
+                ymin = CDbl(tbPBMin.Text.Replace(".", DecimalMark()))
             Else
-                ymax = Log10(CDbl(tbPBMax.Text.Replace(".", ",")))
-                ymin = Log10(CDbl(tbPBMin.Text.Replace(".", ",")))
+                ymax = Log10(CDbl(tbPBMax.Text.Replace(".", DecimalMark())))
+                ymin = Log10(CDbl(tbPBMin.Text.Replace(".", DecimalMark())))
             End If
         Else
             ymax = m(2)
@@ -373,10 +373,10 @@ Partial Public Class Form0
         ' With manual limits, the label values come from the text boxes in real units. Otherwise
         ' the linear labels run from zero to the raw data maxima from LimsGraf.
         If CBChangeLimits.Checked = True Then
-            ymax1 = CDbl(tbPBMax.Text.Replace(".", ","))
-            ymin1 = CDbl(tbPBMin.Text.Replace(".", ","))
-            xmax1 = CDbl(tbLmax.Text.Replace(".", ","))
-            xmin1 = CDbl(tbLmin.Text.Replace(".", ","))
+            ymax1 = CDbl(tbPBMax.Text.Replace(".", DecimalMark()))
+            ymin1 = CDbl(tbPBMin.Text.Replace(".", DecimalMark()))
+            xmax1 = CDbl(tbLmax.Text.Replace(".", DecimalMark()))
+            xmin1 = CDbl(tbLmin.Text.Replace(".", DecimalMark()))
         Else
             ymax1 = lims(2)
             ymin1 = 0

@@ -112,7 +112,7 @@ Partial Public Class Form0
 
         ' Log limits are rounded outward to whole decades so that every axis step below is exactly
         ' one power of ten. For data from 200 to 5000, log10 gives 2.30 and 3.70, which become 2
-        ' and 4.
+        ' and 4. Above 1 the y limit is rounded up the same way; LMinY is already 0.
         If tipoEsc >= 1 Then
             If CInt(LMax) < LMax Then
                 LMax = CInt(LMax) + 1
@@ -123,6 +123,13 @@ Partial Public Class Form0
                 LMin = CInt(LMin) - 1
             Else
                 LMin = CInt(LMin)
+            End If
+            If tipoEsc > 1 Then
+                If CInt(LMaxY) < LMaxY Then
+                    LMaxY = CInt(LMaxY) + 1
+                Else
+                    LMaxY = CInt(LMaxY)
+                End If
             End If
         End If
 
@@ -429,7 +436,7 @@ Partial Public Class Form0
                     val(0).Y = DMarkX
 
                     LimitsTrans1.TransformPoints(val)
-                    gr.DrawString(CStr(CInt(TSeg)), fnt, New SolidBrush(Color.White), val(0).X - 100, val(0).Y - 20)
+                    gr.DrawString(TSeg.ToString.Replace(",", "."), fnt, New SolidBrush(Color.White), val(0).X - 100, val(0).Y - 20)
                 Next
             End If
         End If

@@ -23,14 +23,14 @@ Partial Public Class Form0
             ReDim X(nNodes - 1)
             ReDim Y(nNodes - 1)
             For i = 0 To nNodes - 1
-                X(i) = CDbl(CStr(tbNodes.Rows(i)("X")).Replace(".", ","))
-                Y(i) = CDbl(CStr(tbNodes.Rows(i)("Y")).Replace(".", ","))
+                X(i) = CDbl(CStr(tbNodes.Rows(i)("X")).Replace(".", DecimalMark()))
+                Y(i) = CDbl(CStr(tbNodes.Rows(i)("Y")).Replace(".", DecimalMark()))
             Next
             ReDim Linhas(tbWalls.Rows.Count - 1, WallCols - 1)
             For i = 0 To tbWalls.Rows.Count - 1
                 Linhas(i, Wall) = i + 1
                 For j = NodeI To WallCols - 1
-                    Linhas(i, j) = CDbl(CStr(tbWalls.Rows(i)(j)).Replace(".", ","))
+                    Linhas(i, j) = CDbl(CStr(tbWalls.Rows(i)(j)).Replace(".", DecimalMark()))
                 Next
             Next
         Catch ex As Exception

@@ -495,10 +495,10 @@ Partial Public Class Form0
             ' until Button12 resets the table.
             tbMat.Clear()
             DataGrid3.ReadOnly = True
-            ' The values come in with a dot decimal; the dot is swapped for a comma before CDbl,
-            ' which parses using the current culture.
-            Dim Ev As Double = CDbl(Replace(FormMat.Evl, ".", ",")) ' em kN/cm2
-            Dim U As Double = CDbl(Replace(FormMat.Uvl, ".", ","))
+            ' The values come in with a dot decimal; the dot is swapped for the culture's decimal
+            ' mark before CDbl, which parses using the current culture.
+            Dim Ev As Double = CDbl(Replace(FormMat.Evl, ".", DecimalMark())) ' em kN/cm2
+            Dim U As Double = CDbl(Replace(FormMat.Uvl, ".", DecimalMark()))
             ' Shear modulus from E and Poisson's ratio, G = E / (2(1 + U)); for example E = 21000
             ' and U = 0.3 give 21000 / 2.6 = 8076.92, the Gxs that seccaoC loads.
             Dim G As Double = Ev / (2 * (1 + U)) ' em kN/cm2

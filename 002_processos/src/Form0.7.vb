@@ -14,7 +14,7 @@ Partial Public Class Form0
         Dim dir As String
         dir = IO.Directory.GetCurrentDirectory()
         ' The readers build their paths from the current directory, so it has to be restored once
-        ' GBT.exe exits.
+        ' GBT.exe exits or fails to start.
         IO.Directory.SetCurrentDirectory(dir + "\calc")
         calc.StartInfo.FileName = "GBT.exe"
         ' n = 0 runs GBT.exe with no arguments. Only n = 2 leaves the window style visible.
@@ -26,9 +26,12 @@ Partial Public Class Form0
             calc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         End If
         calc.StartInfo.CreateNoWindow = True
-        calc.Start()
-        calc.WaitForExit()
-        IO.Directory.SetCurrentDirectory(dir)
+        Try
+            calc.Start()
+            calc.WaitForExit()
+        Finally
+            IO.Directory.SetCurrentDirectory(dir)
+        End Try
     End Sub
     Public Sub LoadSheet2()
         Dim s As Short
@@ -179,17 +182,18 @@ Partial Public Class Form0
     End Sub
     Public Function ConvVal(ByVal str As String) As String
 
-        ' The swap to ',' before CDbl expects a comma-decimal culture. Under one, "12.345678"
-        ' shows as "12.3457".
-        str = str.Replace(".", ",")
+        ' The dot becomes the culture's decimal mark before CDbl, and a comma goes back to a dot;
+        ' "12.345678" shows as "12.3457".
+        str = str.Replace(".", DecimalMark())
         str = Math.Round(CDbl(str), 4).ToString()
         str = str.Replace(",", ".")
         Return str
 
     End Function
     ''' <summary>
-    ''' Trims the string and turns '.' into ','. Each run of spaces becomes one sep. Example: " 1.5
-    ''' -2 3 " with '#' gives "1,5#-2#3". Only ' ' counts as blank.
+    ''' Trims the string and turns '.' into the culture's decimal mark. Each run of spaces becomes one
+    ''' sep. Example: " 1.5 -2 3 " with '#' gives "1,5#-2#3" where that mark is ','. Only ' ' counts
+    ''' as blank.
     ''' </summary>
     Public Function TTrim(ByVal str As String, ByVal sep As Char) As String
         Dim no_branco As Boolean
@@ -197,7 +201,7 @@ Partial Public Class Form0
 
         TTrim = ""
         str = str.Trim
-        str = str.Replace(".", ",")
+        str = str.Replace(".", DecimalMark())
         For i = 0 To str.Length - 1
             If str.Chars(i) <> " "c Then
                 TTrim = TTrim + str.Chars(i)
@@ -679,10 +683,10 @@ Partial Public Class Form0
             FullText = FileReader.ReadToEnd()
             FileReader.Close()
 
-            ' Values written with a bare leading dot, like " .5" or "-.5", gain a zero and a
-            ' comma. Other dots are converted later by TTrim.
-            FullText = FullText.Replace(" .", "0,")
-            FullText = FullText.Replace("-.", "-0,")
+            ' Values written with a bare leading dot, like " .5" or "-.5", gain a zero. TTrim
+            ' converts the dots later.
+            FullText = FullText.Replace(" .", " 0.")
+            FullText = FullText.Replace("-.", "-0.")
             FigsTXT = FullText.Split(sep)
 
         Catch ex As Exception

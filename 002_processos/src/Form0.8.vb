@@ -742,13 +742,13 @@ Partial Public Class Form0
     End Sub
     Public Sub GeraImgForm3()
         Dim N, My, Mz, B As Double
-        ' Points become commas before conversion, so the text is parsed with a comma as decimal
-        ' mark under the current culture. Empty or non-numeric text throws InvalidCastException,
+        ' Points become the culture's decimal mark before conversion, so a point is read as the
+        ' decimal mark under the current culture. Empty or non-numeric text throws InvalidCastException,
         ' and nothing here catches it.
-        N = CType(tbN.Text.Replace(".", ","), Double)
-        My = CType(tbMy.Text.Replace(".", ","), Double)
-        Mz = CType(tbMz.Text.Replace(".", ","), Double)
-        B = CType(tbB.Text.Replace(".", ","), Double)
+        N = CType(tbN.Text.Replace(".", DecimalMark()), Double)
+        My = CType(tbMy.Text.Replace(".", DecimalMark()), Double)
+        Mz = CType(tbMz.Text.Replace(".", DecimalMark()), Double)
+        B = CType(tbB.Text.Replace(".", DecimalMark()), Double)
 
         GeraAnalyseModel(N, My, Mz, B)
     End Sub

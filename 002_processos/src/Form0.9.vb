@@ -145,11 +145,13 @@ Partial Public Class Form0
             ' tbNsm must hold an integer, because CInt throws otherwise.
             Nsm = CInt(tbNsm.Text)
             Try
-                ' Exceptions from the solver run are ignored, so LeOut3 reads whatever out3.txt is
-                ' present.
+                ' A failed solver run stops here, so no earlier out3.txt is shown as its results.
                 CallGbt(2)
                 PBar.ProgressBar1.Value = 60
             Catch ex As Exception
+                PBar.Close()
+                MsgBox("Error, can't run GBT.exe", MsgBoxStyle.Critical)
+                Exit Sub
             End Try
             TabControl1.SelectedIndex = 3
             IndLen = 0
@@ -424,9 +426,9 @@ Partial Public Class Form0
 
         Dim c As Char() = {"#"}
         Dim stTemp As String()
-        ' Dots become commas before conversion, so input is parsed with a comma as the decimal
+        ' Dots become the culture's decimal mark before conversion, so a dot is read as the decimal
         ' separator. GeraImp3 turns commas back into dots for the solver.
-        stTemp = TTrim(tbLength.Text.Replace(".", ","), "#").Split(c)
+        stTemp = TTrim(tbLength.Text.Replace(".", DecimalMark()), "#").Split(c)
         NLen = stTemp.Length
         ' Fewer than two entries returns False, but parsing still continues below.
         If NLen >= 2 Then

@@ -30,6 +30,7 @@ Public Class Form1
 
         AxCortona1.Visible = True
         AxCortona1.Scene = fWireframe
+        fName1 = fWireframe.Replace("file://", "")
     End Sub
 
     Public Function daFileName(ByVal fName As String) As String
@@ -46,6 +47,7 @@ Public Class Form1
 
         AxCortona1.Visible = True
         AxCortona1.Scene = fReal
+        fName1 = fReal.Replace("file://", "")
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -111,8 +113,7 @@ Public Class Form1
 
         fOutput = "file://" & Directory.GetCurrentDirectory().ToString() & "/" & sFile
 
-        ' Holds the most recently built scene, which can differ from the one shown after switching
-        ' to an already built view.
+        ' The scene just built; fNet and fSurface then set it to the scene shown, which Save copies.
         fName1 = Directory.GetCurrentDirectory().ToString() & "/" & sFile
         Directory.SetCurrentDirectory(f)
 

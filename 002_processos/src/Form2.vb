@@ -166,9 +166,9 @@ Public Class Form2
 
     Public Function ConvVal(ByVal str As String) As String
         Dim STR2 As String
-        ' Points become commas before CDbl and commas become points after ToString, so the label
-        ' always shows a point as decimal mark.
-        STR2 = str.Replace(".", ",")
+        ' Points become the culture's decimal mark before CDbl and commas become points after
+        ' ToString, so the label always shows a point as decimal mark.
+        STR2 = str.Replace(".", DecimalMark())
         STR2 = CDbl(STR2).ToString
         STR2 = STR2.Replace(",", ".")
         Return STR2
@@ -207,14 +207,14 @@ Public Class Form2
 
     ''' <summary>
     ''' Trim drops the Lf left by splitting on Cr alone. Each run of spaces becomes one sep and
-    ''' points become commas, so "  1.5   2 3" gives "1,5#2#3". Only the space character separates
-    ''' values.
+    ''' points become the culture's decimal mark, so "  1.5   2 3" gives "1,5#2#3" where that mark is
+    ''' ','. Only the space character separates values.
     ''' </summary>
     Public Function TTrim(ByVal str As String, ByVal sep As Char) As String
         Dim out As String = ""
         Dim i As Short, igT As Boolean
         Dim st As String = str.Trim
-        st = st.Replace(".", ",")
+        st = st.Replace(".", DecimalMark())
         For i = 0 To st.Length - 1
             If st(i) <> " "c Then
                 out = out & st(i)

@@ -76,11 +76,11 @@ Public Class FormMatriz
         For r = Form0.PosMat To Form0.nt + Form0.PosMat - 1
             content = Form0.Out1a(r)
             content = content.Trim()
-            ' Bare decimals get a leading zero and points become commas for CDbl, then go back to
-            ' points for display; "-.25" becomes "-0,25" and shows as "-0.25".
-            content = content.Replace(" .", "0.")
+            ' Bare decimals get a leading zero and points become the culture's decimal mark for
+            ' CDbl, then go back to points for display; "-.25" becomes "-0,25" and shows as "-0.25".
+            content = content.Replace(" .", " 0.")
             content = content.Replace("-.", "-0.")
-            content = content.Replace(".", ",")
+            content = content.Replace(".", DecimalMark())
             ' Nine-space gaps become "#", TTrim turns the other space runs into "#", and the
             ' replaces collapse repeated "#" into one field separator.
             content = content.Replace("         ", "#")

@@ -21,7 +21,7 @@ Partial Public Class FormNumericB
             Exit Sub
         End If
 
-        B = CType(tbB.Text.Replace(".", ","), Double)
+        B = CType(tbB.Text.Replace(".", DecimalMark()), Double)
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 

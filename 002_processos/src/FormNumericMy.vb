@@ -30,13 +30,13 @@ Public Class FormNumericMy
             MsgBox("Please, My2 must be a number!", 48) : tbMy2.Focus() : Exit Sub
         End If
 
-        ' CDbl parses in the current culture; dots are first turned into commas, so the text is
-        ' read with a comma as decimal mark.
-        My1 = CDbl(tbMy_1.Text.Replace(".", ","))
-        My2 = CDbl(tbMy2.Text.Replace(".", ","))
-        Py = CDbl(tbPy.Text.Replace(".", ","))
-        Qy = CDbl(tbQy.Text.Replace(".", ","))
-        A = CDbl(tbA.Text.Replace(".", ","))
+        ' CDbl parses in the current culture; dots are first turned into its decimal mark, so a
+        ' dot is read as the decimal mark.
+        My1 = CDbl(tbMy_1.Text.Replace(".", DecimalMark()))
+        My2 = CDbl(tbMy2.Text.Replace(".", DecimalMark()))
+        Py = CDbl(tbPy.Text.Replace(".", DecimalMark()))
+        Qy = CDbl(tbQy.Text.Replace(".", DecimalMark()))
+        A = CDbl(tbA.Text.Replace(".", DecimalMark()))
         DialogResult = DialogResult.OK
     End Sub
 

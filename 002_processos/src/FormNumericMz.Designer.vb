@@ -168,7 +168,7 @@ Partial Class FormNumericMz
         '
         'FormNumericMz
         '
-        Me.AcceptButton = Me.Button2
+        Me.AcceptButton = Me.Button4
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(424, 283)
         Me.ControlBox = False

@@ -37,13 +37,13 @@ Public Class FormNumericMz
             MsgBox("Please, Mz2 must be a number!", 48)
             tbMz2.Focus()
         Else
-            ' Dots become commas first, so input like the default "0.0" converts under a
-            ' comma-decimal culture.
-            Mz1 = CDbl(tbMz1.Text.Replace(".", ","))
-            Mz2 = CDbl(tbMz2.Text.Replace(".", ","))
-            Pz = CDbl(tbPz.Text.Replace(".", ","))
-            Qz = CDbl(tbQz.Text.Replace(".", ","))
-            A = CDbl(tbA.Text.Replace(".", ","))
+            ' Dots become the culture's decimal mark first, so input like the default "0.0"
+            ' converts under a comma-decimal culture.
+            Mz1 = CDbl(tbMz1.Text.Replace(".", DecimalMark()))
+            Mz2 = CDbl(tbMz2.Text.Replace(".", DecimalMark()))
+            Pz = CDbl(tbPz.Text.Replace(".", DecimalMark()))
+            Qz = CDbl(tbQz.Text.Replace(".", DecimalMark()))
+            A = CDbl(tbA.Text.Replace(".", DecimalMark()))
 
             ' Setting this closes the modal dialog. On a failed check the dialog stays open.
             Me.DialogResult = Windows.Forms.DialogResult.OK

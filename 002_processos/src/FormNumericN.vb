@@ -17,7 +17,7 @@ Partial Public Class FormNumericN
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' The raw text is checked here, before periods are turned into commas below.
+        ' The raw text is checked here, before periods are turned into the decimal mark below.
         If Not IsNumeric(tbN.Text) Then
             MsgBox("Please, N must be a number!", MsgBoxStyle.Exclamation)
             tbN.Focus()
@@ -29,10 +29,10 @@ Partial Public Class FormNumericN
             Exit Sub
         End If
 
-        ' Periods become commas before the current-culture conversion, so "2.5" is converted from
-        ' "2,5".
-        N = CType(tbN.Text.Replace(".", ","), Double)
-        nx = CType(tbnx.Text.Replace(".", ","), Double)
+        ' Periods become the culture's decimal mark before the current-culture conversion, so "2.5"
+        ' is converted from "2,5" where that mark is a comma.
+        N = CType(tbN.Text.Replace(".", DecimalMark()), Double)
+        nx = CType(tbnx.Text.Replace(".", DecimalMark()), Double)
         ' Reached only when both fields pass the numeric check.
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub

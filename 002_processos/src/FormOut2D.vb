@@ -22,8 +22,10 @@ Partial Public Class FormOut2D
 
     Private Sub FormOut2D_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Order matters: leDef parses Out5, and GeraImagem needs Def and TickLst filled.
+        ' Order matters: leDef parses Out5, and GeraImagem needs Def and TickLst filled. Without
+        ' out5.txt there is nothing to draw, and the window closes after LeOut5's message.
         LeOut5()
+        If Out5 Is Nothing Then Me.Close() : Exit Sub
         leDef()
         GeraImagem()
 
@@ -233,7 +235,8 @@ Partial Public Class FormOut2D
         Next
     End Sub
     ''' <summary>
-    ''' Returns maxX, minX, maxY, minY at indices 0 to 3; Def needs at least one row.
+    ''' Returns maxX, minX, maxY, minY at indices 0 to 3; Def needs at least one row. Its last row,
+    ''' which leDef leaves unfilled, is not counted.
     ''' </summary>
     Function LimsDef() As Double()
         'limites da nova imagem
@@ -243,7 +246,7 @@ Partial Public Class FormOut2D
         Dim MinX As Double = Def(0, 0)
         Dim MaxY As Double = Def(0, 1)
         Dim MinY As Double = Def(0, 1)
-        For i = 0 To Def.GetLength(0) - 1
+        For i = 0 To Def.GetLength(0) - 2
             If MaxX < Def(i, 0) Then
                 MaxX = Def(i, 0)
             End If

@@ -36,16 +36,16 @@ Public Class FormTempCU
             tbTeta.Focus()
         Else
             Try
-                ' Dots become commas before CDbl, which parses using the current culture. If one
+                ' Dots become the culture's decimal mark before CDbl, which parses using it. If one
                 ' conversion throws, the earlier fields are already overwritten.
-                bw = CDbl(tbbw.Text.Replace(".", ","))
-                inw = CDbl(tbinw.Text.Replace(".", ","))
-                bf = CDbl(tbbf.Text.Replace(".", ","))
-                inf = CDbl(tbinf.Text.Replace(".", ","))
-                bl = CDbl(tbbl.Text.Replace(".", ","))
-                inl = CDbl(tbinl.Text.Replace(".", ","))
-                t = CDbl(tbt.Text.Replace(".", ","))
-                teta = CDbl(tbTeta.Text.Replace(".", ","))
+                bw = CDbl(tbbw.Text.Replace(".", DecimalMark()))
+                inw = CDbl(tbinw.Text.Replace(".", DecimalMark()))
+                bf = CDbl(tbbf.Text.Replace(".", DecimalMark()))
+                inf = CDbl(tbinf.Text.Replace(".", DecimalMark()))
+                bl = CDbl(tbbl.Text.Replace(".", DecimalMark()))
+                inl = CDbl(tbinl.Text.Replace(".", DecimalMark()))
+                t = CDbl(tbt.Text.Replace(".", DecimalMark()))
+                teta = CDbl(tbTeta.Text.Replace(".", DecimalMark()))
                 ' This is reached only after all eight values are stored, and it closes the modal
                 ' dialog with OK.
                 Me.DialogResult = Windows.Forms.DialogResult.OK

@@ -45,23 +45,23 @@ Public Class FormTempIT
             tbtw.Focus()
             Exit Sub
         End If
-        ' Dots become commas before conversion, so "0.25" is read as "0,25", which parses as 0.25
-        ' where comma is the decimal separator.
+        ' Dots become the culture's decimal mark before conversion, so "0.25" is read as "0,25",
+        ' which parses as 0.25, where comma is the decimal separator.
         Try
             'determining cross section properties
 
-            bw = CType(tbbw.Text.Replace(".", ","), Double)
-            inw = CType(tbinw.Text.Replace(".", ","), Double)
+            bw = CType(tbbw.Text.Replace(".", DecimalMark()), Double)
+            inw = CType(tbinw.Text.Replace(".", DecimalMark()), Double)
 
-            bf1 = CType(tbbf1.Text.Replace(".", ","), Double)
-            inf1 = CType(tbinf1.Text.Replace(".", ","), Double)
+            bf1 = CType(tbbf1.Text.Replace(".", DecimalMark()), Double)
+            inf1 = CType(tbinf1.Text.Replace(".", DecimalMark()), Double)
 
-            bf2 = CType(tbbf2.Text.Replace(".", ","), Double)
-            inf2 = CType(tbinf2.Text.Replace(".", ","), Double)
+            bf2 = CType(tbbf2.Text.Replace(".", DecimalMark()), Double)
+            inf2 = CType(tbinf2.Text.Replace(".", DecimalMark()), Double)
 
-            tw = CType(tbtw.Text.Replace(".", ","), Double)
-            tf1 = CType(tbtf1.Text.Replace(".", ","), Double)
-            tf2 = CType(tbtf2.Text.Replace(".", ","), Double)
+            tw = CType(tbtw.Text.Replace(".", DecimalMark()), Double)
+            tf1 = CType(tbtf1.Text.Replace(".", DecimalMark()), Double)
+            tf2 = CType(tbtf2.Text.Replace(".", DecimalMark()), Double)
 
             ' Setting DialogResult closes the modal dialog; OK has no DialogResult of its own, so
             ' Enter also runs these checks.

@@ -74,19 +74,19 @@ Public Class FormTempRack
             ' If a conversion throws, fields assigned before it keep their new values and the
             ' dialog stays open.
             Try
-                ' The implicit String-to-Double conversion uses the current culture, so the
-                ' dot-to-comma swap makes "2.5" read as 2,5 where comma is the decimal separator.
-                bw = tbbw.Text.Replace(".", ",")
-                inw = tbinw.Text.Replace(".", ",")
-                bf = tbbf.Text.Replace(".", ",")
-                inf = tbinf.Text.Replace(".", ",")
-                blo = tbblo.Text.Replace(".", ",")
-                inlo = tbinlo.Text.Replace(".", ",")
-                bli = tbbli.Text.Replace(".", ",")
-                inli = tbinli.Text.Replace(".", ",")
-                t = tbt.Text.Replace(".", ",")
-                teta1 = tbTeta1.Text.Replace(".", ",")
-                teta2 = tbTeta2.Text.Replace(".", ",")
+                ' The implicit String-to-Double conversion uses the current culture, so swapping the
+                ' dot for its decimal mark makes "2.5" read as 2.5.
+                bw = tbbw.Text.Replace(".", DecimalMark())
+                inw = tbinw.Text.Replace(".", DecimalMark())
+                bf = tbbf.Text.Replace(".", DecimalMark())
+                inf = tbinf.Text.Replace(".", DecimalMark())
+                blo = tbblo.Text.Replace(".", DecimalMark())
+                inlo = tbinlo.Text.Replace(".", DecimalMark())
+                bli = tbbli.Text.Replace(".", DecimalMark())
+                inli = tbinli.Text.Replace(".", DecimalMark())
+                t = tbt.Text.Replace(".", DecimalMark())
+                teta1 = tbTeta1.Text.Replace(".", DecimalMark())
+                teta2 = tbTeta2.Text.Replace(".", DecimalMark())
                 ' Reached only after all eleven conversions succeed; this closes the modal dialog.
                 Me.DialogResult = DialogResult.OK
             Catch ex As Exception

@@ -12,12 +12,12 @@ Public Class FormTempRetangular
             tbinb.Focus()
         Else
             Try
-                ' Dots become commas, so 2.5 and 2,5 reach CDbl as the same text, read with the
-                ' current culture.
-                b = CDbl(tbb.Text.Replace(".", ","))
-                inb = CDbl(tbinb.Text.Replace(".", ","))
+                ' Dots become the culture's decimal mark, so 2.5 and 2,5 reach CDbl as the same
+                ' text where that mark is a comma, read with the current culture.
+                b = CDbl(tbb.Text.Replace(".", DecimalMark()))
+                inb = CDbl(tbinb.Text.Replace(".", DecimalMark()))
                 ' t skips the checks above; a bad value throws here into the Catch.
-                t = CDbl(tbt.Text.Replace(".", ","))
+                t = CDbl(tbt.Text.Replace(".", DecimalMark()))
                 Me.DialogResult = DialogResult.OK
             Catch ex As Exception
                 MsgBox("Error, please verify all inputs", MsgBoxStyle.Critical)

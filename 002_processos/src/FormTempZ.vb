@@ -56,14 +56,14 @@ Public Class FormTempZ
                 ' IsNumeric checked the text before the dot was replaced, so a value can still
                 ' fail here; the Catch handles that. Fields are assigned in order, so a failure
                 ' leaves earlier ones already changed.
-                bw = CDbl(tbbw.Text.Replace(".", ","))
-                inw = CDbl(tbinw.Text.Replace(".", ","))
-                bf = CDbl(tbbf.Text.Replace(".", ","))
-                inf = CDbl(tbinf.Text.Replace(".", ","))
-                bl = CDbl(tbbl.Text.Replace(".", ","))
-                inl = CDbl(tbinl.Text.Replace(".", ","))
-                t = CDbl(tbt.Text.Replace(".", ","))
-                teta = CDbl(tbTeta.Text.Replace(".", ","))
+                bw = CDbl(tbbw.Text.Replace(".", DecimalMark()))
+                inw = CDbl(tbinw.Text.Replace(".", DecimalMark()))
+                bf = CDbl(tbbf.Text.Replace(".", DecimalMark()))
+                inf = CDbl(tbinf.Text.Replace(".", DecimalMark()))
+                bl = CDbl(tbbl.Text.Replace(".", DecimalMark()))
+                inl = CDbl(tbinl.Text.Replace(".", DecimalMark()))
+                t = CDbl(tbt.Text.Replace(".", DecimalMark()))
+                teta = CDbl(tbTeta.Text.Replace(".", DecimalMark()))
                 ' Setting DialogResult closes the modal dialog; the caller reads the Shared fields
                 ' after OK.
                 Me.DialogResult = DialogResult.OK

@@ -51,13 +51,17 @@ Module Module1
     Public FigCor() As Double = New Double() {1, 1, 2, 2, 2, 2, 3, 3, 3, 3, 3, 3, 3, 3, 3, 3, 3, 3, 3, 3}
     Public Fig2(,) As Double = New Double(27, 2) {{-0.4, -0.6, 2}, {0, 0, 2}, {0, 0, 2}, {0.4, -0.6, 2}, {-0.5, -0.6, 2}, {0.5, -0.6, 2}, {-0.6, -0.8, 1}, {-0.5, -0.6, 1}, {-0.5, -0.8, 1}, {-0.4, -0.6, 1}, {-0.4, -0.8, 1}, {-0.3, -0.6, 1}, {-0.3, -0.8, 1}, {-0.2, -0.6, 1}, {-0.2, -0.8, 1}, {-0.1, -0.6, 1}, {-0.1, -0.8, 1}, {0, -0.6, 1}, {0, -0.8, 1}, {0.1, -0.6, 1}, {0.1, -0.8, 1}, {0.2, -0.6, 1}, {0.2, -0.8, 1}, {0.3, -0.6, 1}, {0.3, -0.8, 1}, {0.4, -0.6, 1}, {0.4, -0.8, 1}, {0.5, -0.6, 1}}
     '-------------------FUNCTIONS------------------------------
-    '- Function TTrim, purpose: replace '.' with ',' and each run of ' ' with 'sep'
+    '- Function DecimalMark, purpose: the decimal mark of the current culture, which CDbl reads
+    Function DecimalMark() As String
+        Return Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
+    End Function
+    '- Function TTrim, purpose: replace '.' with DecimalMark and each run of ' ' with 'sep'
     Function TTrim(ByVal str As String, ByVal sep As Char) As String
         Dim flg As Boolean
         Dim i As Short
         Dim str1 As String = ""
         str = str.Trim()
-        str = str.Replace(".", ",")
+        str = str.Replace(".", DecimalMark())
         For i = 0 To str.Length() - 1
             If str(i) <> " "c Then
                 str1 = str1 + str(i)

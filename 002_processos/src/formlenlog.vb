@@ -43,11 +43,11 @@ Public Class FormLenLog
         End If
 
         Try
-            ' Dots become commas before conversion, which follows the current culture. A count
+            ' Dots become the culture's decimal mark before conversion, which follows it. A count
             ' outside the Int16 range throws here.
-            NLen = CInt(tbNLen.Text.Replace(".", ","))
-            FromLen = CDbl(tbFromLen.Text.Replace(".", ","))
-            ToLen = CDbl(tbToLen.Text.Replace(".", ","))
+            NLen = CInt(tbNLen.Text.Replace(".", DecimalMark()))
+            FromLen = CDbl(tbFromLen.Text.Replace(".", DecimalMark()))
+            ToLen = CDbl(tbToLen.Text.Replace(".", DecimalMark()))
 
             ' Reached only when all three conversions succeed; a failure keeps the dialog open,
             ' with earlier fields already overwritten.

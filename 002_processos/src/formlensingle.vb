@@ -26,9 +26,9 @@ Public Class FormLenSingle
         End If
 
         Try
-            ' Dots become commas before CDbl, which follows the current culture; a failed
+            ' Dots become the culture's decimal mark before CDbl, which follows it; a failed
             ' conversion keeps the dialog open.
-            LenSingle = CDbl(tbLenSing.Text.Replace(".", ","))
+            LenSingle = CDbl(tbLenSing.Text.Replace(".", DecimalMark()))
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
             MsgBox("Please, verify if L is a number!", MsgBoxStyle.Critical)

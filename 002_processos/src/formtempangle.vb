@@ -24,14 +24,14 @@ Public Class FormTempAngle
             Me.tbinb.Focus()
         Else
             Try
-                ' A dot becomes a comma so CDbl reads "2.5" as 2.5 under a comma-decimal culture.
-                FormTempAngle.h = CDbl(Me.tbh.Text.Replace(".", ","))
-                FormTempAngle.inh = CDbl(Me.tbinh.Text.Replace(".", ","))
-                FormTempAngle.b = CDbl(Me.tbb.Text.Replace(".", ","))
-                FormTempAngle.inb = CDbl(Me.tbinb.Text.Replace(".", ","))
+                ' A dot becomes the culture's decimal mark so CDbl reads "2.5" as 2.5.
+                FormTempAngle.h = CDbl(Me.tbh.Text.Replace(".", DecimalMark()))
+                FormTempAngle.inh = CDbl(Me.tbinh.Text.Replace(".", DecimalMark()))
+                FormTempAngle.b = CDbl(Me.tbb.Text.Replace(".", DecimalMark()))
+                FormTempAngle.inb = CDbl(Me.tbinb.Text.Replace(".", DecimalMark()))
                 ' t has no check above, so an empty or non-numeric t lands in the Catch, after h,
                 ' inh, b and inb are already stored.
-                FormTempAngle.t = CDbl(Me.tbt.Text.Replace(".", ","))
+                FormTempAngle.t = CDbl(Me.tbt.Text.Replace(".", DecimalMark()))
                 ' Only this closes the dialog; Button1 sets no DialogResult itself.
                 Me.DialogResult = DialogResult.OK
             Catch ex As Exception
