@@ -67,6 +67,48 @@ Public Class DeformedTests
         Assert.Equal(DialogResult.Cancel, shown)
     End Sub
 
+    ''' <summary>The viewer's connection point for its events: it keeps the cookies it advised.</summary>
+    Private Class ViewerEvents
+        Implements Runtime.InteropServices.UCOMIConnectionPointContainer, Runtime.InteropServices.UCOMIConnectionPoint
+        Public Advised As New List(Of Integer)
+        Public Sub FindConnectionPoint(ByRef riid As Guid, ByRef ppCP As Runtime.InteropServices.UCOMIConnectionPoint) Implements Runtime.InteropServices.UCOMIConnectionPointContainer.FindConnectionPoint
+            ppCP = Me
+        End Sub
+        Public Sub Advise(ByVal pUnkSink As Object, ByRef pdwCookie As Integer) Implements Runtime.InteropServices.UCOMIConnectionPoint.Advise
+            pdwCookie = Advised.Count + 1
+            Advised.Add(pdwCookie)
+        End Sub
+        Public Sub Unadvise(ByVal dwCookie As Integer) Implements Runtime.InteropServices.UCOMIConnectionPoint.Unadvise
+            Advised.Remove(dwCookie)
+        End Sub
+        Public Sub EnumConnectionPoints(ByRef ppEnum As Runtime.InteropServices.UCOMIEnumConnectionPoints) Implements Runtime.InteropServices.UCOMIConnectionPointContainer.EnumConnectionPoints
+        End Sub
+        Public Sub GetConnectionInterface(ByRef pIID As Guid) Implements Runtime.InteropServices.UCOMIConnectionPoint.GetConnectionInterface
+        End Sub
+        Public Sub GetConnectionPointContainer(ByRef ppCPC As Runtime.InteropServices.UCOMIConnectionPointContainer) Implements Runtime.InteropServices.UCOMIConnectionPoint.GetConnectionPointContainer
+        End Sub
+        Public Sub EnumConnections(ByRef ppEnum As Runtime.InteropServices.UCOMIEnumConnections) Implements Runtime.InteropServices.UCOMIConnectionPoint.EnumConnections
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ViewerEventsAreUnadvisedWhenTheProviderIsDisposed()
+        Dim viewer As New ViewerEvents()
+        Dim provider As CortonaVRMLClientLibrary._CortonaEvents_Event = Activator.CreateInstance(
+            GetType(CortonaVRMLClientLibrary._CortonaEvents_Event).Assembly.GetType("CortonaVRMLClientLibrary._CortonaEvents_EventProvider"),
+            Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {viewer}, Nothing)
+        Dim loaded As New CortonaVRMLClientLibrary._CortonaEvents_OnSceneLoadedEventHandler(Sub(success) Return)
+        ' Removing a handler that was never added changes nothing.
+        provider.remove_OnSceneLoaded(loaded)
+        provider.add_OnSceneLoaded(loaded)
+        provider.add_Click(Sub() Return)
+        Assert.Equal({1, 2}, viewer.Advised)
+        ' Releasing the connection point itself needs a real COM object; the sinks go first.
+        Record.Exception(Sub() CType(provider, IDisposable).Dispose())
+        GC.SuppressFinalize(provider)
+        Assert.Empty(viewer.Advised)
+    End Sub
+
     <Fact>
     Public Sub ThreeDPlotWritesBothVrmlScenes()
         Dim frm As Form0 = MemberTests.WithResults()

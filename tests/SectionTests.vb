@@ -131,6 +131,10 @@ Public Class SectionTests
         ' Mono's clipboard keeps no images; the copy must still take the drawn picture.
         Dim frm As Form0 = MainWindow()
         Assert.Null(Record.Exception(Sub() Click(frm.Button11)))
+        ' The other tabs' pictures are not drawn yet: their Copy buttons have nothing to copy.
+        For Each b As Button In {frm.Button65, frm.Button67, frm.Button69, frm.Button68}
+            Assert.Null(Record.Exception(Sub() Click(b)))
+        Next
         frm.Close()
     End Sub
 

@@ -669,11 +669,11 @@ Partial Public Class Form0
     End Sub
 
     Private Sub Button69_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button69.Click
-        Clipboard.SetDataObject(PictureBox4.Image)
+        If PictureBox4.Image IsNot Nothing Then Clipboard.SetDataObject(PictureBox4.Image)
     End Sub
 
     Private Sub Button68_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button68.Click
-        Clipboard.SetDataObject(PictureBox5.Image)
+        If PictureBox5.Image IsNot Nothing Then Clipboard.SetDataObject(PictureBox5.Image)
     End Sub
 
 

@@ -823,8 +823,8 @@ Partial Public Class Form0
     Private Sub Button11_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
 
         ' PictureBox1.Image is Nothing until a section has been drawn, and SetDataObject rejects
-        ' Nothing with ArgumentNullException.
-        Clipboard.SetDataObject(PictureBox1.Image)
+        ' Nothing with ArgumentNullException, so there is nothing to copy then.
+        If PictureBox1.Image IsNot Nothing Then Clipboard.SetDataObject(PictureBox1.Image)
 
     End Sub
 

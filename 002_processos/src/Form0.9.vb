@@ -244,7 +244,7 @@ Partial Public Class Form0
     End Sub
 
     Private Sub Button65_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button65.Click
-        Clipboard.SetDataObject(PictureBox2.Image)
+        If PictureBox2.Image IsNot Nothing Then Clipboard.SetDataObject(PictureBox2.Image)
     End Sub
     Private Sub cbAxis_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAxis.CheckedChanged
         ' Redraws only when LeDados reports the data was read.
@@ -295,7 +295,7 @@ Partial Public Class Form0
     End Sub
 
     Private Sub Button67_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button67.Click
-        Clipboard.SetDataObject(PictureBox3.Image)
+        If PictureBox3.Image IsNot Nothing Then Clipboard.SetDataObject(PictureBox3.Image)
     End Sub
 
     Sub LeOut3()

@@ -84,8 +84,8 @@ namespace CortonaVRMLClientLibrary
 			try
 			{
 				// The count is taken before any removal. The loop stops right after a RemoveAt, so
-				// the shifted indexes are never read.
-				int count = m_aEventSinkHelpers.Count;
+				// the shifted indexes are never read. With no list yet, or none left, it is 0.
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -161,7 +161,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -223,7 +223,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -285,7 +285,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -347,7 +347,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -409,7 +409,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -471,7 +471,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -533,7 +533,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -595,7 +595,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -657,7 +657,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -719,7 +719,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -781,7 +781,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -843,7 +843,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -905,7 +905,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -967,7 +967,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1029,7 +1029,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1091,7 +1091,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1153,7 +1153,7 @@ namespace CortonaVRMLClientLibrary
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1210,10 +1210,13 @@ namespace CortonaVRMLClientLibrary
 		/// <summary>
 		/// The list is touched only inside the null check. After the last remove, both the
 		/// connection point and the list are null, so a later Dispose or finalizer call skips the
-		/// Clear instead of dereferencing null.
+		/// Clear instead of dereferencing null. Each sink still listed is unadvised first, so the
+		/// viewer calls no handler after this.
 		/// </summary>
 		private void ReleaseConnectionPoint() {
 			if (m_ConnectionPoint != null) {
+				foreach (_CortonaEvents_SinkHelper sink in m_aEventSinkHelpers)
+					m_ConnectionPoint.Unadvise(sink.m_dwCookie);
 				Marshal.ReleaseComObject(m_ConnectionPoint);
 				m_ConnectionPoint = null;
 				m_aEventSinkHelpers.Clear();
