@@ -927,14 +927,17 @@ Partial Public Class Form0
         FrmProg.Show()
         ' The input file has to be written before the solver runs, and the results are loaded only
         ' after it has finished.
-        GeraImp1()
+        Try
+            GeraImp1()
 
-        FrmProg.ProgressBar1.Value = 60
-        CallGbt(1)
-        FrmProg.ProgressBar1.Value = 90
-        LoadSheet2()
-        FrmProg.ProgressBar1.Value = 100
-        FrmProg.Close()
+            FrmProg.ProgressBar1.Value = 60
+            CallGbt(1)
+            FrmProg.ProgressBar1.Value = 90
+            LoadSheet2()
+            FrmProg.ProgressBar1.Value = 100
+        Finally
+            FrmProg.Close()
+        End Try
         TabControl1.SelectedIndex = 1
 
     End Sub

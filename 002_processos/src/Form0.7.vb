@@ -30,6 +30,7 @@ Partial Public Class Form0
             calc.Start()
             calc.WaitForExit()
         Finally
+            calc.Dispose()
             IO.Directory.SetCurrentDirectory(dir)
         End Try
     End Sub
@@ -51,7 +52,7 @@ Partial Public Class Form0
             ntList(s - 1) = s
             Text1 = Text1 + s.ToString() + " "
         Next s
-        ComboBox1.SelectedItem = 1
+        ComboBox1.SelectedItem = 1S
         tbModVals.Text = Text1
         leDef(True, Modo)
         CriaEspLst(N1)
@@ -534,7 +535,7 @@ Partial Public Class Form0
             If vString <> "" Then
                 For i = 0 To vectchar.Length - 1
                     vspc = CInt(vectchar(i))
-                    If vect.BinarySearch(vspc) < 0 Then
+                    If Not vect.Contains(vspc) Then
                         If vspc >= 1 And vspc <= nt Then
                             vect.Add(vspc)
                         End If
@@ -544,7 +545,7 @@ Partial Public Class Form0
             ' Toggles the mode in the combo box. If it is absent it is added. If it is already
             ' present, the selection is reduced to that mode alone.
             vspc = CInt(ComboBox1.Text)
-            If vect.BinarySearch(vspc) < 0 Then
+            If Not vect.Contains(vspc) Then
                 vect.Add(vspc)
             Else
                 vect.Clear()
@@ -581,7 +582,7 @@ Partial Public Class Form0
                 For i = 0 To vectchar.Length - 1
                     vspc = CInt(vectchar(i))
 
-                    If vect.BinarySearch(vspc) < 0 Then
+                    If Not vect.Contains(vspc) Then
                         If vspc >= 1 And vspc <= nt Then
                             vect.Add(vspc)
                         Else

@@ -107,15 +107,20 @@ Public Class Form1
         myProcess.StartInfo.Arguments = a
         myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         myProcess.StartInfo.CreateNoWindow = True 'Foca não
-        myProcess.Start()
+        Try
+            myProcess.Start()
 
-        myProcess.WaitForExit()
+            myProcess.WaitForExit()
 
-        fOutput = "file://" & Directory.GetCurrentDirectory().ToString() & "/" & sFile
+            fOutput = "file://" & Directory.GetCurrentDirectory().ToString() & "/" & sFile
 
-        ' The scene just built; fNet and fSurface then set it to the scene shown, which Save copies.
-        fName1 = Directory.GetCurrentDirectory().ToString() & "/" & sFile
-        Directory.SetCurrentDirectory(f)
+            ' The scene just built; fNet and fSurface then set it to the scene shown, which Save
+            ' copies.
+            fName1 = Directory.GetCurrentDirectory().ToString() & "/" & sFile
+        Finally
+            myProcess.Dispose()
+            Directory.SetCurrentDirectory(f)
+        End Try
 
     End Sub
 

@@ -126,7 +126,7 @@ Public Class Form2
         For i = 1 To CShort(nt)
             ComboBox1.Items.Add(i)
         Next
-        ComboBox1.SelectedItem = 1
+        ComboBox1.SelectedItem = 1S
         ' The order leDef, CriaEspLst, GeraImagem is required, because GeraImagem looks up the
         ' current Def's thicknesses in EspList.
         leDef(True, Modo)
