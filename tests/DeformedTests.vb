@@ -63,7 +63,7 @@ Public Class DeformedTests
         File.Delete("calc/out5.txt")
         Dim shown As DialogResult
         WithDialogs(Sub() shown = New FormOut2D().ShowDialog())
-        Assert.Equal({"Error, can't read output files"}, Messages.Select(Function(m) m.Substring(0, Math.Min(m.Length, 30))))
+        Assert.StartsWith("Error, can't read output files", Assert.Single(Messages))
         Assert.Equal(DialogResult.Cancel, shown)
     End Sub
 

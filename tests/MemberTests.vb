@@ -114,7 +114,7 @@ Public Class MemberTests
         Finally
             File.Move(gbt & ".off", gbt)
         End Try
-        Assert.Equal({"Error, can't run GBT.exe"}, Messages.Select(Function(m) m.Substring(0, Math.Min(m.Length, 24))))
+        Assert.StartsWith("Error, can't run GBT.exe", Assert.Single(Messages))
         Assert.Equal(2, frm.TabControl1.SelectedIndex)
         Assert.Equal(ProgramDir(), Directory.GetCurrentDirectory())
         frm.Close()
