@@ -1075,7 +1075,7 @@ namespace AxCortonaVRMLClientLibrary
                 {
                     throw new AxHost.InvalidActiveXStateException("Picture", AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return ((System.Drawing.Image)(GetPictureFromIPicture(this.ocx.Picture)));
+                return GetPictureFromIPicture(this.ocx.Picture);
             }
         }
 
@@ -1596,11 +1596,11 @@ namespace AxCortonaVRMLClientLibrary
             this.ocx.Edit();
         }
 
-              /// <summary>
-              /// Prefixed with Ctl so it stays apart from Control.Refresh, which repaints the host
-              /// window. This one calls the control's own Refresh.
-              /// </summary>
-              public virtual void CtlRefresh()
+        /// <summary>
+        /// Prefixed with Ctl so it stays apart from Control.Refresh, which repaints the host
+        /// window. This one calls the control's own Refresh.
+        /// </summary>
+        public virtual void CtlRefresh()
         {
             if ((this.ocx == null))
             {
@@ -1609,14 +1609,14 @@ namespace AxCortonaVRMLClientLibrary
             this.ocx.Refresh();
         }
 
-                /// <summary>
-                /// Registers the event multicaster with the control's _CortonaEvents connection
-                /// point. The multicaster is built first because the cookie needs it as the sink
-                /// object. The cookie also needs ocx. If ocx is null or the connection fails, the
-                /// exception is swallowed, cookie stays null and none of the events below are
-                /// raised.
-                /// </summary>
-                protected override void CreateSink()
+        /// <summary>
+        /// Registers the event multicaster with the control's _CortonaEvents connection
+        /// point. The multicaster is built first because the cookie needs it as the sink
+        /// object. The cookie also needs ocx. If ocx is null or the connection fails, the
+        /// exception is swallowed, cookie stays null and none of the events below are
+        /// raised.
+        /// </summary>
+        protected override void CreateSink()
         {
             try
             {
