@@ -1,13 +1,6 @@
 Imports System.Drawing.Drawing2D
 
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
-
-
-#Region " Código gerado pelo Windows Form Designer "
-
-#End Region
-
 
     Public Sub CallGbt(ByVal n As Short)
         Dim calc As New System.Diagnostics.Process()

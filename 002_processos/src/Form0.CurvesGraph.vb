@@ -1,11 +1,6 @@
-Imports Microsoft.Win32
 Imports System.Drawing.Drawing2D
 Imports System.Math
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-
-#End Region
 #Region "Graficos"
     Public Sub GeraGraf1(ByVal tipoEsc As Int16)
         ' tipoEsc = 0 => escala linear

@@ -1,10 +1,7 @@
 Option Strict Off
 Option Explicit On 
-Imports System
-Imports VB = Microsoft.VisualBasic
 
 Partial Public Class Form0
-	Inherits System.Windows.Forms.Form
 
     Public Function LimsGraf(ByVal Graf(,) As Double) As Double()
         Dim i As Integer

@@ -1,9 +1,7 @@
 Imports System.IO
-Imports AxCortonaVRMLClientLibrary
 Imports System.Math
 
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
 
     Sub GeraImp3()
         Try

@@ -2,7 +2,6 @@ Imports System.Drawing.Drawing2D
 
 
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
     '---------------------------------------
     '----------------
 

@@ -1,10 +1,7 @@
 Imports System.IO
 
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
 
-#Region " Numerical Results Data "
-#End Region
 
     ''' <summary>
     ''' CheckedChanged fires both for the button being cleared and for the one being set, so only

@@ -1,17 +1,10 @@
 Imports System.Drawing.Text
 Imports System.Drawing.Drawing2D
-Imports Microsoft.Win32
 Imports System.Math
-Imports System.Drawing.Imaging
-Imports System.Drawing.Printing
 
 Imports System.IO
 
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-
-#End Region
 
     ''' <summary>
     ''' Draws the result diagram into PictureBox5. When tipoEsc is 0, both axes are linear. When it

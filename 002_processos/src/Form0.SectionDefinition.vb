@@ -1,9 +1,6 @@
 Imports System.IO
 
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
-
-#Region " Windows Form Designer generated code "
 
     ''' <summary>
     ''' Column indices into the second dimension of Linhas. They follow the column order of tbWalls
@@ -16,9 +13,6 @@ Partial Public Class Form0
     Const Mat As Integer = 4
     Const Inodes As Integer = 5
     Public Const Tick As Integer = 6
-
-
-#End Region
 
     ''' <summary>
     ''' Loads a preset C section and replaces all three tables. The lips are 0.8 long, the web is 12

@@ -1,10 +1,6 @@
-Imports System
-Imports System.Windows.Forms
-Imports System.Data.SqlClient
 Imports System.Math
 
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Reads the node and wall tables into X, Y, Linhas and nLinhas and builds TickLst. Nodes and

@@ -1,11 +1,7 @@
 Imports System.Drawing.Drawing2D
 Partial Public Class Form0
-    Inherits System.Windows.Forms.Form
 
-#Region "."
-
-#Region "."
-#Region "Atributos vacios"
+#Region "Controls"
     ''' <summary>
     ''' WithEvents lets Handles clauses bind to these controls. Assigning a new control to one of
     ''' these fields detaches the handlers from the old control and attaches them to the new one.
@@ -258,8 +254,7 @@ Partial Public Class Form0
     Friend WithEvents LBxsc As System.Windows.Forms.Label
 #End Region
 
-#Region "."
-#Region "Atributos Formularios Definicion"
+#Region "Section template dialogs"
     ''' <summary>
     ''' These child-form references start as Nothing, and each must be created before its members
     ''' are used.
@@ -271,7 +266,7 @@ Partial Public Class Form0
     Dim FrmAngle As FormTempAngle
     Dim FrmRectAngle As FormTempRetangular
 #End Region
-#Region "Atributos Varillas Sueltas"
+#Region "Section data"
     ''' <summary>
     ''' The column indices below run from 0 to 6, so this count must stay one above the highest
     ''' index. Adding a column means adding a new index and raising this value at the same time.
@@ -310,7 +305,7 @@ Partial Public Class Form0
     ''' </summary>
     Dim tbNodes, tbWalls, tbMat As DataTable
 #End Region
-#Region "Atributos Dibujo Varillas Sueltas"
+#Region "Section drawing and tab pages"
     Dim FTime As Boolean
     ''' <summary>
     ''' After PathND is sized, each element is Nothing and needs its own New GraphicsPath.
@@ -329,7 +324,7 @@ Partial Public Class Form0
     Dim TabPageSheet4p As Boolean
     Dim FTNodes As Boolean
 #End Region
-#Region "Nuevos Atributos-"
+#Region "Cross-section analysis"
     ''' <summary>
     ''' Int16 and Short are the same type, so IndMat, NTC, GrafTP and the Short fields mix without
     ''' conversion.
@@ -346,7 +341,7 @@ Partial Public Class Form0
     Public Shared PosMat As Short
     Public Shared NomeMat As String
 #End Region
-#Region "Atributos Calculos Parametricos"
+#Region "Member analysis and results"
     Dim N1, N2 As Short
     ''' <summary>
     ''' Def, Figs, PtosNumeric and Out4 are two-dimensional, so ReDim Preserve can change only their
@@ -411,17 +406,13 @@ Partial Public Class Form0
     Dim Out4(,) As String
     Dim Nsm As Short
 #End Region
-#Region "Textos de ayuda"
+#Region "Help texts"
     ''' <summary>
     ''' These Shared Strings start as Nothing. Concatenating them with &amp; treats Nothing as
     ''' empty, but calling a member such as Length on them throws.
     ''' </summary>
     Public Shared helpTitulo As String
     Public Shared helpTexto As String
-#End Region
-#End Region
-
-#End Region
 #End Region
 
     'Requerido por el Diseñador de Windows Forms

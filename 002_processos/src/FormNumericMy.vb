@@ -1,8 +1,6 @@
 Public Class FormNumericMy
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
     ''' <summary>
     ''' Shared, so callers read these after the dialog closes; Cancel leaves earlier values in
     ''' place.
@@ -13,7 +11,6 @@ Public Class FormNumericMy
     Public Shared A As Double
     Public Shared My2 As Double
     Public Shared My1Show As Boolean
-#End Region
 
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' Checks stop at the first non-numeric box, which gets focus; DialogResult stays unset, so
