@@ -46,7 +46,7 @@ Public Class MemberTests
     <Fact>
     Public Sub NumericalModelFollowsElementsSupportsAndLoads()
         Dim frm As Form0 = OnMemberTab()
-        frm.cbNunerical.Checked = True
+        frm.cbNumerical.Checked = True
         frm.tbNumericN.Text = "4"
         Click(frm.Button46)
         Dim pictures As New List(Of Byte()) From {Png(frm.PictureBox3.Image)}
@@ -79,11 +79,11 @@ Public Class MemberTests
         Dim frm As Form0 = OnMemberTab()
         WithDialogs(Sub() Click(frm.Button44), Ok("tbFromLen=10", "tbToLen=1000", "tbNLen=3"))
         Assert.Equal(" 10 100 1000", frm.tbLength.Text)
-        Assert.True(frm.LeLenght())
+        Assert.True(frm.LeLength())
         frm.tbLength.Text = "5"
-        WithDialogs(Sub() Assert.False(frm.LeLenght()))
+        WithDialogs(Sub() Assert.False(frm.LeLength()))
         frm.tbLength.Text = "5 x"
-        WithDialogs(Sub() Assert.False(frm.LeLenght()))
+        WithDialogs(Sub() Assert.False(frm.LeLength()))
         Assert.Equal({"Insert at least two member lengths.", "All lengths must be a real number"}, Messages.Select(Function(m) If(m.Contains("two member"), "Insert at least two member lengths.", If(m.Contains("real number"), "All lengths must be a real number", Nothing))).Where(Function(m) m IsNot Nothing))
         frm.Close()
     End Sub

@@ -117,14 +117,14 @@ Partial Public Class Form0
     End Sub
 
     Private Sub Button48_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button48.Click
-        ' IndLen stays within 0 to NLen - 1 so that Lenghts(IndLen) remains valid.
+        ' IndLen stays within 0 to NLen - 1 so that Lengths(IndLen) remains valid.
         If IndLen < (NLen - 1S) Then
             IndLen = IndLen + 1S
             CalcBallPos()
             GeraGraf1(GrafTP)
             leDiag()
             GeraDiag(DiagTP)
-            Me.LBLenSel.Text = Lenghts(CInt(IndLen))
+            Me.LBLenSel.Text = Lengths(CInt(IndLen))
             actLabels()
         End If
     End Sub
@@ -142,10 +142,10 @@ Partial Public Class Form0
             ' Rows are read in pairs as segments: a length between the x of row ux and row ux+1
             ' takes the y of row ux. A later matching pair overwrites an earlier one, and an odd
             ' row count makes ux + 1 run past the last row.
-            If ((Lenghts(CInt(IndLen)) >= GrafAtual(ux, 0)) And (Lenghts(CInt(IndLen)) <= GrafAtual(ux + 1, 0))) Then
-                BallPos(0).X = Lenghts(CInt(IndLen))
+            If ((Lengths(CInt(IndLen)) >= GrafAtual(ux, 0)) And (Lengths(CInt(IndLen)) <= GrafAtual(ux + 1, 0))) Then
+                BallPos(0).X = Lengths(CInt(IndLen))
                 BallPos(0).Y = GrafAtual(ux, 1)
-                LineMark(0).X = Lenghts(CInt(IndLen))
+                LineMark(0).X = Lengths(CInt(IndLen))
             End If
         Next
 
@@ -158,7 +158,7 @@ Partial Public Class Form0
             GeraGraf1(GrafTP)
             leDiag()
             GeraDiag(DiagTP)
-            Me.LBLenSel.Text = Lenghts(CInt(IndLen))
+            Me.LBLenSel.Text = Lengths(CInt(IndLen))
             actLabels()
         End If
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class Form0
         Me.Button70 = New System.Windows.Forms.Button()
         Me.GroupBox12 = New System.Windows.Forms.GroupBox()
         Me.rbVibAna = New System.Windows.Forms.RadioButton()
-        Me.rbStanAma = New System.Windows.Forms.RadioButton()
+        Me.rbStabAna = New System.Windows.Forms.RadioButton()
         Me.Button16 = New System.Windows.Forms.Button()
         Me.cbMat = New System.Windows.Forms.CheckBox()
         Me.cbOrders = New System.Windows.Forms.CheckBox()
@@ -175,7 +175,7 @@ Partial Public Class Form0
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.TabControl2 = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
-        Me.cbAnalitical = New System.Windows.Forms.CheckBox()
+        Me.cbAnalytical = New System.Windows.Forms.CheckBox()
         Me.Button47 = New System.Windows.Forms.Button()
         Me.Button45 = New System.Windows.Forms.Button()
         Me.Label44 = New System.Windows.Forms.Label()
@@ -200,7 +200,7 @@ Partial Public Class Form0
         Me.rbStodola = New System.Windows.Forms.RadioButton()
         Me.rbCholesky = New System.Windows.Forms.RadioButton()
         Me.Label53 = New System.Windows.Forms.Label()
-        Me.cbNunerical = New System.Windows.Forms.CheckBox()
+        Me.cbNumerical = New System.Windows.Forms.CheckBox()
         Me.Button46 = New System.Windows.Forms.Button()
         Me.Button40 = New System.Windows.Forms.Button()
         Me.Button37 = New System.Windows.Forms.Button()
@@ -353,7 +353,7 @@ Partial Public Class Form0
         '
         Me.GroupBox12.Anchor = (System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left)
         Me.GroupBox12.Controls.Add(Me.rbVibAna)
-        Me.GroupBox12.Controls.Add(Me.rbStanAma)
+        Me.GroupBox12.Controls.Add(Me.rbStabAna)
         Me.GroupBox12.Location = New System.Drawing.Point(576, 512)
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(184, 80)
@@ -369,17 +369,17 @@ Partial Public Class Form0
         Me.rbVibAna.TabIndex = 1
         Me.rbVibAna.Text = "Vibration Analysis"
         '
-        'rbStanAma
+        'rbStabAna
         '
-        Me.rbStanAma.CausesValidation = False
-        Me.rbStanAma.Checked = True
-        Me.rbStanAma.Cursor = System.Windows.Forms.Cursors.PanNorth
-        Me.rbStanAma.Location = New System.Drawing.Point(16, 16)
-        Me.rbStanAma.Name = "rbStanAma"
-        Me.rbStanAma.Size = New System.Drawing.Size(144, 24)
-        Me.rbStanAma.TabIndex = 0
-        Me.rbStanAma.TabStop = True
-        Me.rbStanAma.Text = "Stability Analysis"
+        Me.rbStabAna.CausesValidation = False
+        Me.rbStabAna.Checked = True
+        Me.rbStabAna.Cursor = System.Windows.Forms.Cursors.PanNorth
+        Me.rbStabAna.Location = New System.Drawing.Point(16, 16)
+        Me.rbStabAna.Name = "rbStabAna"
+        Me.rbStabAna.Size = New System.Drawing.Size(144, 24)
+        Me.rbStabAna.TabIndex = 0
+        Me.rbStabAna.TabStop = True
+        Me.rbStabAna.Text = "Stability Analysis"
         '
         'Button16
         '
@@ -1976,7 +1976,7 @@ Partial Public Class Form0
         '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.cbAnalitical)
+        Me.TabPage1.Controls.Add(Me.cbAnalytical)
         Me.TabPage1.Controls.Add(Me.Button47)
         Me.TabPage1.Controls.Add(Me.Button45)
         Me.TabPage1.Controls.Add(Me.Label44)
@@ -2001,17 +2001,17 @@ Partial Public Class Form0
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Text = "Analytical solution"
         '
-        'cbAnalitical
+        'cbAnalytical
         '
-        Me.cbAnalitical.Anchor = (System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left)
-        Me.cbAnalitical.Checked = True
-        Me.cbAnalitical.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.cbAnalitical.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cbAnalitical.Location = New System.Drawing.Point(19, 353)
-        Me.cbAnalitical.Name = "cbAnalitical"
-        Me.cbAnalitical.Size = New System.Drawing.Size(152, 24)
-        Me.cbAnalitical.TabIndex = 162
-        Me.cbAnalitical.Text = "Use Analytical Solution"
+        Me.cbAnalytical.Anchor = (System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left)
+        Me.cbAnalytical.Checked = True
+        Me.cbAnalytical.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.cbAnalytical.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbAnalytical.Location = New System.Drawing.Point(19, 353)
+        Me.cbAnalytical.Name = "cbAnalytical"
+        Me.cbAnalytical.Size = New System.Drawing.Size(152, 24)
+        Me.cbAnalytical.TabIndex = 162
+        Me.cbAnalytical.Text = "Use Analytical Solution"
         '
         'Button47
         '
@@ -2169,7 +2169,7 @@ Partial Public Class Form0
         Me.TabPage2.Controls.Add(Me.Button61)
         Me.TabPage2.Controls.Add(Me.GroupBox11)
         Me.TabPage2.Controls.Add(Me.Label53)
-        Me.TabPage2.Controls.Add(Me.cbNunerical)
+        Me.TabPage2.Controls.Add(Me.cbNumerical)
         Me.TabPage2.Controls.Add(Me.Button46)
         Me.TabPage2.Controls.Add(Me.Button40)
         Me.TabPage2.Controls.Add(Me.Button37)
@@ -2243,15 +2243,15 @@ Partial Public Class Form0
         Me.Label53.TabIndex = 162
         Me.Label53.Text = "Eigensystem solver:"
         '
-        'cbNunerical
+        'cbNumerical
         '
-        Me.cbNunerical.Anchor = (System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left)
-        Me.cbNunerical.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cbNunerical.Location = New System.Drawing.Point(14, 362)
-        Me.cbNunerical.Name = "cbNunerical"
-        Me.cbNunerical.Size = New System.Drawing.Size(152, 24)
-        Me.cbNunerical.TabIndex = 161
-        Me.cbNunerical.Text = "Use Numerical Solution"
+        Me.cbNumerical.Anchor = (System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left)
+        Me.cbNumerical.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbNumerical.Location = New System.Drawing.Point(14, 362)
+        Me.cbNumerical.Name = "cbNumerical"
+        Me.cbNumerical.Size = New System.Drawing.Size(152, 24)
+        Me.cbNumerical.TabIndex = 161
+        Me.cbNumerical.Text = "Use Numerical Solution"
         '
         'Button46
         '

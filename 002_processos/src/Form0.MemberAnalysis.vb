@@ -16,7 +16,7 @@ Partial Public Class Form0
             Dim filestream As StreamWriter = File.CreateText(System.IO.Directory.GetCurrentDirectory & "\calc\inp3.txt")
             ' The first line tells the solver which layout follows: 1 for the analytical block, 2
             ' for the numeric block.
-            If cbAnalitical.Checked Then
+            If cbAnalytical.Checked Then
                 filestream.WriteLine(1)
             Else
                 filestream.WriteLine(2)
@@ -25,7 +25,7 @@ Partial Public Class Form0
 
             Dim stTemp As String()
             Dim LenStr As Char() = {"#"}
-            ' Splits on '#' the same way LeLenght does, so the count written next matches the
+            ' Splits on '#' the same way LeLength does, so the count written next matches the
             ' lengths validated there.
             stTemp = TTrim(tbLength.Text, "#").Split(LenStr)
             filestream.WriteLine(tbNsm.Text)
@@ -38,7 +38,7 @@ Partial Public Class Form0
                 filestream.WriteLine(stTemp(i).Replace(",", "."))
             Next
 
-            If cbAnalitical.Checked Then
+            If cbAnalytical.Checked Then
                 'Geraçao para integral numeric
                 filestream.WriteLine(tbNumInt.Text.Replace(",", "."))
                 filestream.WriteLine(tbHWays.Text.Replace(",", "."))
@@ -134,7 +134,7 @@ Partial Public Class Form0
         Dim PBar As New FormProgressBar()
         Dim resultado As Boolean
 
-        resultado = LeLenght()
+        resultado = LeLength()
         If resultado = True Then
             PBar.Show()
             GeraImp3()
@@ -153,7 +153,7 @@ Partial Public Class Form0
             End Try
             TabControl1.SelectedIndex = 3
             IndLen = 0
-            LBLenSel.Text = CStr(Lenghts(0))
+            LBLenSel.Text = CStr(Lengths(0))
             PBar.ProgressBar1.Value = 70
             'Vai ser 1 para iniciar
             GrafMode = 1
@@ -418,7 +418,7 @@ Partial Public Class Form0
 
     End Sub
 
-    Public Function LeLenght() As Boolean
+    Public Function LeLength() As Boolean
 
         Dim i As Short
 
@@ -430,22 +430,22 @@ Partial Public Class Form0
         NLen = stTemp.Length
         ' Fewer than two entries returns False, but parsing still continues below.
         If NLen >= 2 Then
-            LeLenght = True
+            LeLength = True
 
         Else
-            LeLenght = False
+            LeLength = False
             MsgBox("Insert at least two member lengths.", 64)
             tbLength.Focus()
         End If
-        ' Lenghts is rebuilt even when validation fails, so earlier lengths are discarded.
-        ReDim Lenghts(stTemp.Length - 1)
+        ' Lengths is rebuilt even when validation fails, so earlier lengths are discarded.
+        ReDim Lengths(stTemp.Length - 1)
         Try
             For i = 0 To stTemp.Length - 1
-                Lenghts(i) = CType(stTemp(i), Double)
+                Lengths(i) = CType(stTemp(i), Double)
             Next i
         Catch ex As Exception
-            ' Entries parsed before the failing one stay stored in Lenghts.
-            LeLenght = False
+            ' Entries parsed before the failing one stay stored in Lengths.
+            LeLength = False
             MsgBox("All lengths must be a real number", 48)
             tbLength.Focus()
         End Try

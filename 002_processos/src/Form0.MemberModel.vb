@@ -858,16 +858,16 @@ Partial Public Class Form0
         CallGeraGraph3()
     End Sub
 
-    Private Sub cbNunerical_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbNunerical.CheckedChanged
+    Private Sub cbNumerical_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbNumerical.CheckedChanged
         ' Clearing the other box raises its handler, which does nothing when unchecked, so the two
         ' handlers do not loop.
-        If cbNunerical.Checked = True Then
-            cbAnalitical.Checked = False
+        If cbNumerical.Checked = True Then
+            cbAnalytical.Checked = False
         End If
     End Sub
-    Private Sub cbAnalitical_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAnalitical.CheckedChanged
-        If cbAnalitical.Checked = True Then
-            cbNunerical.Checked = False
+    Private Sub cbAnalytical_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAnalytical.CheckedChanged
+        If cbAnalytical.Checked = True Then
+            cbNumerical.Checked = False
         End If
     End Sub
 

@@ -164,7 +164,7 @@ Partial Public Class Form0
 
         ' The checked option selects the buckling wording; otherwise the vibration wording is
         ' used.
-        If rbStanAma.Checked = True Then
+        If rbStabAna.Checked = True Then
             stAnaNum = "buckling"
             stBuckVib2 = "Buckling load"
             stBuckVib = "lb = "
@@ -173,7 +173,7 @@ Partial Public Class Form0
             stBuckVib2 = "Vibration analysis"
             stBuckVib = "w = "
         End If
-        stAnaNum2 = "Results of " & stAnaNum & " analysis of member with L = " & CStr(Lenghts(IndLen)) & " (Mode " & CStr(GrafMode) & "):"
+        stAnaNum2 = "Results of " & stAnaNum & " analysis of member with L = " & CStr(Lengths(IndLen)) & " (Mode " & CStr(GrafMode) & "):"
         lbString1.Text = stAnaNum2
         lbString2.Text = stBuckVib2 & ": " & stBuckVib & Out4(ind, 0)
     End Sub

@@ -585,9 +585,9 @@ Partial Public Class Form0
     Sub calcXL()
         Dim isc As Short
         Dim ValXL As Double
-        If cbAnalitical.Checked Then
+        If cbAnalytical.Checked Then
             NXL = CInt(tbNumInt.Text)
-        ElseIf cbNunerical.Checked Then
+        ElseIf cbNumerical.Checked Then
             NXL = CInt(tbNumericN.Text)
         End If
         ReDim tbXL(NXL)
@@ -655,7 +655,7 @@ Partial Public Class Form0
         End Try
     End Sub
 
-    Private Sub rbStanAma_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbStanAma.CheckedChanged
+    Private Sub rbStabAna_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbStabAna.CheckedChanged
     End Sub
 
     Private Sub rbVibAna_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbVibAna.CheckedChanged

@@ -863,9 +863,9 @@ Partial Public Class Form0
             ' cria nova instância de streamWriter para arquivo
             writer = File.CreateText(Directory.GetCurrentDirectory & "\calc\inp1.txt")
 
-            ' The first line is 1 when rbStanAma is checked and 2 otherwise, followed by a 0 and
+            ' The first line is 1 when rbStabAna is checked and 2 otherwise, followed by a 0 and
             ' then the wall count.
-            If rbStanAma.Checked = True Then
+            If rbStabAna.Checked = True Then
                 writer.WriteLine(1)
             Else
                 writer.WriteLine(2)

@@ -177,8 +177,8 @@ Partial Public Class Form0
     Friend WithEvents Button59 As System.Windows.Forms.Button
     Friend WithEvents Label47 As System.Windows.Forms.Label
     Friend WithEvents Button60 As System.Windows.Forms.Button
-    Friend WithEvents cbNunerical As System.Windows.Forms.CheckBox
-    Friend WithEvents cbAnalitical As System.Windows.Forms.CheckBox
+    Friend WithEvents cbNumerical As System.Windows.Forms.CheckBox
+    Friend WithEvents cbAnalytical As System.Windows.Forms.CheckBox
     Friend WithEvents tbNsm As System.Windows.Forms.TextBox
     Friend WithEvents tbNumInt As System.Windows.Forms.TextBox
     Friend WithEvents tbHWays As System.Windows.Forms.TextBox
@@ -235,7 +235,7 @@ Partial Public Class Form0
     Friend WithEvents Button65 As System.Windows.Forms.Button
     Friend WithEvents rbVibAna As System.Windows.Forms.RadioButton
     Friend WithEvents lbString1 As System.Windows.Forms.Label
-    Friend WithEvents rbStanAma As System.Windows.Forms.RadioButton
+    Friend WithEvents rbStabAna As System.Windows.Forms.RadioButton
     Friend WithEvents Label58 As System.Windows.Forms.Label
     Friend WithEvents Button67 As System.Windows.Forms.Button
     Friend WithEvents lbString2 As System.Windows.Forms.Label
@@ -378,7 +378,7 @@ Partial Public Class Form0
     ''' GrafTP, DiagTP and GrafMode are all Int16 because they share one As clause.
     ''' </summary>
     Dim GrafTP, DiagTP, GrafMode As Int16
-    Dim Lenghts() As Double
+    Dim Lengths() As Double
     Dim IndLen As Short
     Dim BallX, BallY As Double
     Dim GrafLST As ArrayList
