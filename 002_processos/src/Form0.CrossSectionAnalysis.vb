@@ -478,7 +478,7 @@ Partial Public Class Form0
     Public Sub GeraImp2()
 
         Try
-            IO.File.Delete(IO.Directory.GetCurrentDirectory() + "\calc\inp2.txt")
+            IO.File.Delete(IO.Directory.GetCurrentDirectory() + ImpFile2)
         Catch exp As Exception
             MsgBox("Error", )
         End Try
@@ -486,7 +486,7 @@ Partial Public Class Form0
         Dim FileWriter As IO.StreamWriter
         Dim s As Short
         Try
-            FileWriter = IO.File.CreateText(IO.Directory.GetCurrentDirectory + "\calc\inp2.txt")
+            FileWriter = IO.File.CreateText(IO.Directory.GetCurrentDirectory + ImpFile2)
             ' File format: the count on the first line, then one mode number per line.
             FileWriter.WriteLine(ntList.Length)
             NTC = ntList.Length
@@ -672,7 +672,7 @@ Partial Public Class Form0
         sep2(0) = Chr(35)
 
         Try
-            FileReader = IO.File.OpenText(IO.Directory.GetCurrentDirectory + "\calc\figs.txt")
+            FileReader = IO.File.OpenText(IO.Directory.GetCurrentDirectory + FigsFile)
 
             FullText = FileReader.ReadToEnd()
             FileReader.Close()

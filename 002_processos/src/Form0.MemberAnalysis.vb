@@ -7,13 +7,13 @@ Partial Public Class Form0
         Try
             ' A failure to delete only shows a message; CreateText below still runs and overwrites
             ' any existing inp3.txt.
-            File.Delete(System.IO.Directory.GetCurrentDirectory & "\calc\inp3.txt")
+            File.Delete(System.IO.Directory.GetCurrentDirectory & ImpFile3)
         Catch ex As Exception
             MsgBox("Error")
         End Try
         Try
             ' Create a new file     .
-            Dim filestream As StreamWriter = File.CreateText(System.IO.Directory.GetCurrentDirectory & "\calc\inp3.txt")
+            Dim filestream As StreamWriter = File.CreateText(System.IO.Directory.GetCurrentDirectory & ImpFile3)
             ' The first line tells the solver which layout follows: 1 for the analytical block, 2
             ' for the numeric block.
             If cbAnalytical.Checked Then
@@ -301,7 +301,7 @@ Partial Public Class Form0
         Dim stTemp As String() 'VETOR EM QUE O ARQUIVO DE SAÍDA SERÁ DIVIDIDO
 
         Try
-            Dim filestream As StreamReader = File.OpenText(System.IO.Directory.GetCurrentDirectory & "\calc\out3.txt")
+            Dim filestream As StreamReader = File.OpenText(System.IO.Directory.GetCurrentDirectory & FileOut3)
             Dim stFile As String = filestream.ReadToEnd
 
             filestream.Close()

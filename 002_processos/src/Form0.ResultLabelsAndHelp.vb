@@ -32,7 +32,7 @@ Partial Public Class Form0
         Dim GrafD As Int16
         Dim strMark1() As Char = {Chr(13)}
         Dim outChar() As Char = {"#"c}
-        File1 = File.OpenText(Directory.GetCurrentDirectory & "\calc\out4.txt")
+        File1 = File.OpenText(Directory.GetCurrentDirectory & FileOut4)
         strA = File1.ReadToEnd
         File1.Close()
 
@@ -76,83 +76,83 @@ Partial Public Class Form0
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        showHelp("\help\1.txt", "Help: Material Model")
+        showHelp(FileHelp1, "Help: Material Model")
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        showHelp("\help\2.txt", "Help: Natural Nodes")
+        showHelp(FileHelp2, "Help: Natural Nodes")
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        showHelp("\help\3.txt", "Help: Section Walls")
+        showHelp(FileHelp3, "Help: Section Walls")
     End Sub
 
     Private Sub Button70_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button70.Click
-        showHelp("\help\4.txt", "Help: Section Plot Controls")
+        showHelp(FileHelp4, "Help: Section Plot Controls")
     End Sub
 
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
-        showHelp("\help\21.txt", "Help: Cross-Section Geometrical Properties")
+        showHelp(FileHelp21, "Help: Cross-Section Geometrical Properties")
     End Sub
 
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
-        showHelp("\help\22.txt", "Help: GBT Matrices")
+        showHelp(FileHelp22, "Help: GBT Matrices")
     End Sub
 
     Private Sub Button71_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button71.Click
-        showHelp("\help\23.txt", "Help: GBT Modes Display and Selection Tools")
+        showHelp(FileHelp23, "Help: GBT Modes Display and Selection Tools")
     End Sub
 
     Private Sub Button72_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button72.Click
-        showHelp("\help\31.txt", "Help – Analytical or Numerical")
+        showHelp(FileHelp31, "Help – Analytical or Numerical")
     End Sub
 
     Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
-        showHelp("\help\32.txt", "Help: Analytical: Loading")
+        showHelp(FileHelp32, "Help: Analytical: Loading")
     End Sub
 
     Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
-        showHelp("\help\33.txt", "Help: Analytical: Number of Halfwaves")
+        showHelp(FileHelp33, "Help: Analytical: Number of Halfwaves")
     End Sub
 
     Private Sub Button45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button45.Click
-        showHelp("\help\34.txt", "Help: Analytical: Number of Intervals")
+        showHelp(FileHelp34, "Help: Analytical: Number of Intervals")
     End Sub
 
     Private Sub Button34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
-        showHelp("\help\35.txt", "Help: Numerical: Number of Finite Elelments")
+        showHelp(FileHelp35, "Help: Numerical: Number of Finite Elelments")
     End Sub
 
     Private Sub Button61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button61.Click
-        showHelp("\help\36.txt", "Help: Numerical: Eigensystem Solver")
+        showHelp(FileHelp36, "Help: Numerical: Eigensystem Solver")
     End Sub
 
     Private Sub Button35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
-        showHelp("\help\37.txt", "Help - Numerical: Modal Boundary Conditions")
+        showHelp(FileHelp37, "Help - Numerical: Modal Boundary Conditions")
     End Sub
 
     Private Sub Button41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button41.Click
-        showHelp("\help\312.txt", "Help – Number of Eigenmodes")
+        showHelp(FileHelp312, "Help – Number of Eigenmodes")
     End Sub
 
     Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
-        showHelp("\help\313.txt", "Help – Lengths")
+        showHelp(FileHelp313, "Help – Lengths")
     End Sub
 
     Private Sub Button51_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button51.Click
-        showHelp("\help\41.txt", "Help – Case Selection: Length")
+        showHelp(FileHelp41, "Help – Case Selection: Length")
     End Sub
 
     Private Sub Button52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button52.Click
-        showHelp("\help\42.txt", "Help – Case Selection: Mode")
+        showHelp(FileHelp42, "Help – Case Selection: Mode")
     End Sub
 
     Private Sub Button53_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button53.Click
-        showHelp("\help\43.txt", "Help – Deformed Configuration")
+        showHelp(FileHelp43, "Help – Deformed Configuration")
     End Sub
 
     Private Sub Button59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button59.Click
-        showHelp("\help\45.txt", "Help – Plot Options")
+        showHelp(FileHelp45, "Help – Plot Options")
     End Sub
 
     Public Sub actString()

@@ -627,12 +627,12 @@ Partial Public Class Form0
         Try
             ' Any old file is removed first and failures here are ignored. A missing calc folder
             ' shows up as the message below when the file is created.
-            File.Delete(Directory.GetCurrentDirectory + "\calc\inp4.txt")
+            File.Delete(Directory.GetCurrentDirectory + ImpFile4)
         Catch exp As Exception
         End Try
         Try
             Dim file_wr As StreamWriter
-            file_wr = File.CreateText(Directory.GetCurrentDirectory + "\calc\inp4.txt")
+            file_wr = File.CreateText(Directory.GetCurrentDirectory + ImpFile4)
             file_wr.WriteLine(dms)
             file_wr.WriteLine(IndLen + 1)
             file_wr.WriteLine(GrafMode)

@@ -854,14 +854,14 @@ Partial Public Class Form0
             ' The path is resolved against the current working directory, so the calc folder must
             ' exist there. A failed delete only shows a message, and the file is still written
             ' afterwards.
-            File.Delete(Directory.GetCurrentDirectory & "\calc\inp1.txt")
+            File.Delete(Directory.GetCurrentDirectory & ImpFile1)
         Catch ex As Exception
             MsgBox("Error")
         End Try
 
         Try
             ' cria nova instância de streamWriter para arquivo
-            writer = File.CreateText(Directory.GetCurrentDirectory & "\calc\inp1.txt")
+            writer = File.CreateText(Directory.GetCurrentDirectory & ImpFile1)
 
             ' The first line is 1 when rbStabAna is checked and 2 otherwise, followed by a 0 and
             ' then the wall count.

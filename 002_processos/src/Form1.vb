@@ -77,7 +77,7 @@ Public Class Form1
         ' Captured before the directory change so the input path stays absolute and the original
         ' directory can be restored.
         Dim f As String = Directory.GetCurrentDirectory()
-        Dim arquivo As String = f & "\calc\out6.txt"
+        Dim arquivo As String = f & FileOut6
 
         ' Backslashes would act as escapes inside the Lisp string literal.
         arquivo = arquivo.Replace("\", "/")

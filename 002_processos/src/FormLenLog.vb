@@ -63,6 +63,6 @@ Public Class FormLenLog
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        showHelp("\help\314.txt", "Help – Lengths: Log-Uniform")
+        showHelp(FileHelp314, "Help – Lengths: Log-Uniform")
     End Sub
 End Class

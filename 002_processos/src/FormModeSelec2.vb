@@ -111,7 +111,7 @@ Public Class FormModeSelec2
 
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Module1.showHelp("\help\44.txt", "Help – Deformed Configuration: GBT Modes")
+        Module1.showHelp(FileHelp44, "Help – Deformed Configuration: GBT Modes")
     End Sub
 
 End Class

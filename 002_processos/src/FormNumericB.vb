@@ -30,6 +30,6 @@ Partial Public Class FormNumericB
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        showHelp("\help\39.txt", "Help – Numerical: Bimoment")
+        showHelp(FileHelp39, "Help – Numerical: Bimoment")
     End Sub
 End Class

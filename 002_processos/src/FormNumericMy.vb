@@ -46,6 +46,6 @@ Public Class FormNumericMy
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        showHelp("\help\315.txt", "Help – Numerical: Major axis bending moment")
+        showHelp(FileHelp315, "Help – Numerical: Major axis bending moment")
     End Sub
 End Class

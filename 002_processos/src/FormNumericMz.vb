@@ -56,6 +56,6 @@ Public Class FormNumericMz
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        showHelp("\help\310.txt", "Help – Numerical: Minor axis bending moment")
+        showHelp(FileHelp310, "Help – Numerical: Minor axis bending moment")
     End Sub
 End Class

@@ -42,7 +42,7 @@ Partial Public Class FormNumericN
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        showHelp("\help\38.txt", "Help – Numerical: Axial force")
+        showHelp(FileHelp38, "Help – Numerical: Axial force")
     End Sub
 
     Private Sub FormNumericN_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

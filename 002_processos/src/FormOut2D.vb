@@ -197,7 +197,7 @@ Partial Public Class FormOut2D
         Try
             ' Read from the calc folder under the current working directory; a failure only shows
             ' a message.
-            TheFile = IO.File.OpenText(IO.Directory.GetCurrentDirectory & "\calc\out5.txt") 'le os dados do 2D
+            TheFile = IO.File.OpenText(IO.Directory.GetCurrentDirectory & FileOut5) 'le os dados do 2D
             Linita = TheFile.ReadToEnd
             TheFile.Close()
 
