@@ -226,8 +226,6 @@ Partial Public Class Form0
         Dim myPathArray(nLinhas) As GraphicsPath
         Dim myPathArray2(N) As GraphicsPath
         Dim myPath, myPath2 As GraphicsPath
-        Dim myPath3 As New GraphicsPath()
-        Dim myPath4 As New GraphicsPath()
 
         Dim myMatrix, myMatrix2 As New Drawing2D.Matrix
 

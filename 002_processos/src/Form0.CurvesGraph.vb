@@ -7,10 +7,9 @@ Partial Public Class Form0
         ' tipoEsc = 1 => escala logar./linear 
         ' tipoEsc = 2 => escala logarítmica
         Dim g As Graphics
-        Dim mGraph, mC() As Double
         Dim matG(,), matG1(,) As Double
         Dim matG2 As New ArrayList
-        Dim mPoint(), ball() As PointF
+        Dim ball() As PointF
         Dim pn As Pen
         Dim lims() As Double
         Dim matM As New Drawing2D.Matrix

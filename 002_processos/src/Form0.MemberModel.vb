@@ -16,11 +16,8 @@ Partial Public Class Form0
         Dim Lims() As Double
         Dim Xmx, Ymn, YMx, Xmn As Double
         Dim espessura As Short
-        Dim alpha As Double
-        Dim RevAlpha As Double
         Dim MyPen As Pen
         Dim Plano(espessura / 2) As Drawing2D.GraphicsPath
-        Dim ind, z, scale As Double
         Dim Ptos1() As System.Drawing.PointF
         Dim PtosNum() As System.Drawing.PointF
         Dim esp, j2 As Integer
@@ -28,7 +25,6 @@ Partial Public Class Form0
         Dim GraphMatrix2 As New Drawing2D.Matrix 'matriz de transformação, qdo aplicada cresce ao inverso 
         Dim corFigura As New Color
         Dim font_im As New Font("Arial", 16)
-        Dim printRect As RectangleF
 
         '-----novos
         Dim LimsAux(4) As Double
@@ -226,7 +222,7 @@ Partial Public Class Form0
 
         Dim Concfig(,) As Double
         Dim Figura(,) As Double
-        Dim i, j, k, IndF, nn As Short
+        Dim i, j, k As Short
         k = 0
 
         For i = 0 To FigLst.Count - 1

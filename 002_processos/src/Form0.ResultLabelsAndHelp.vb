@@ -28,7 +28,7 @@ Partial Public Class Form0
         Dim File1 As StreamReader
         Dim strA, strB() As String
         Dim i As Int16
-        Dim strC(), auxB() As String
+        Dim strC() As String
         Dim GrafD As Int16
         Dim strMark1() As Char = {Chr(13)}
         Dim outChar() As Char = {"#"c}
@@ -40,7 +40,6 @@ Partial Public Class Form0
         ' leading line feed.
         strB = strA.Split(strMark1)
         ReDim Out4(Nsm * NLen, 8)
-        Dim newChar() As Char = {"#"c}
         GrafD = NLen * Nsm
         ' Rows are stored mode by mode: all NLen lengths of mode 1, then those of mode 2, and so
         ' on.

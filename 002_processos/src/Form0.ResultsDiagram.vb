@@ -139,7 +139,6 @@ Partial Public Class Form0
         DMaxLimsX = LMax - LMin
         DMaxLimsY = LMaxY - LMinY
 
-        Dim PenY As New System.Drawing.Pen(Color.Gold, 2)
         gr = GetGraf(5)
 
         gr.Clear(Color.Black)

@@ -295,34 +295,10 @@ Partial Public Class Form0
     ''' </summary>
     Public Shared nLinhas As Double
     ''' <summary>
-    ''' Boolean fields start False, so FirstTime, and FTime and FTNodes below, read False until code
-    ''' sets them.
-    ''' </summary>
-    Dim FirstTime As Boolean
-    ''' <summary>
     ''' When a Dim list shares one As clause, every name gets that type. So tbNodes, tbWalls and
     ''' tbMat are all DataTable, and the same holds for N1, N2 and the Numeric pairs below.
     ''' </summary>
     Dim tbNodes, tbWalls, tbMat As DataTable
-#End Region
-#Region "Section drawing and tab pages"
-    Dim FTime As Boolean
-    ''' <summary>
-    ''' After PathND is sized, each element is Nothing and needs its own New GraphicsPath.
-    ''' GraphicsPath is IDisposable.
-    ''' </summary>
-    Dim PathND() As System.Drawing.Drawing2D.GraphicsPath ' Punto de la deformada
-    ''' <summary>
-    ''' Each tab page field has a Boolean partner named the same plus "p". The page starts as
-    ''' Nothing and the flag as False.
-    ''' </summary>
-    Private TabPageSheet2 As System.Windows.Forms.TabPage
-    Dim TabPageSheet2p As Boolean
-    Private TabPageSheet3 As System.Windows.Forms.TabPage
-    Dim TabPageSheet3p As Boolean
-    Private TabPageSheet4 As System.Windows.Forms.TabPage
-    Dim TabPageSheet4p As Boolean
-    Dim FTNodes As Boolean
 #End Region
 #Region "Cross-section analysis"
     ''' <summary>

@@ -264,12 +264,11 @@ Public Class Form2
         Dim lims() As Double, X1 As Double, Y1 As Double, X2 As Double, Y2 As Double
         Dim GrP(N) As GraphicsPath
         Dim gr As Graphics
-        Dim CP As New GraphicsPath, CP2 As New GraphicsPath, lx As Double, ly As Double
+        Dim CP2 As New GraphicsPath, lx As Double, ly As Double
         Dim MSC As Drawing2D.Matrix = New Matrix, MCG As Drawing2D.Matrix = New Matrix
-        Dim fnt As New Font("Arial", 16)
         Dim PV(N * 2) As PointF
         Dim PSC(3) As PointF, PCG(3) As PointF
-        Dim MorSC As Double, MorCG As Double
+        Dim MorCG As Double
         Dim b1 As Double, b2 As Double
         Dim ESp As Integer
 
@@ -311,7 +310,6 @@ Public Class Form2
         PCG(1) = New PointF(0, Y1)
         PCG(2) = New PointF(0, Y2 - b2)
 
-        Dim pn As New Pen(Color.Gold, 2)
 
         gr = GetGraf()
         gr.Clear(PictureBox1.BackColor)

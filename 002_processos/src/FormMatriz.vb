@@ -118,7 +118,7 @@ Public Class FormMatriz
     ''' Trims the ends and replaces each run of spaces with one sep; "a  b c" gives "a#b#c".
     ''' </summary>
     Public Function TTrim(ByVal str As String, ByVal sep As Char) As String
-        Dim s, i As Short
+        Dim s As Short
         Dim result As String = ""
         Dim strTemp As String = str.Trim()
         Dim islastspace As Boolean

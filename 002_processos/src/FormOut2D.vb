@@ -10,7 +10,6 @@ Partial Public Class FormOut2D
     ''' Sorted, duplicate-free values from Def column 2; a value's index sets its red line width.
     ''' </summary>
     Dim TickLst As New ArrayList
-    Dim vl As Short = 6
 
 	Public Sub New()
         MyBase.New()
@@ -181,7 +180,7 @@ Partial Public Class FormOut2D
     ''' </summary>
     Function GetGraf() As Graphics
         Dim o_Bitmap As New Bitmap(PictureBox1.Width, PictureBox1.Height)
-        PictureBox1.Image = CType(o_Bitmap, System.Drawing.Image)
+        PictureBox1.Image = o_Bitmap
         Dim oGrafico As Graphics
         oGrafico = Graphics.FromImage(o_Bitmap)
         Return oGrafico
@@ -209,7 +208,7 @@ Partial Public Class FormOut2D
 
     End Sub
     Sub leDef()
-        Dim i, j, indx As Short
+        Dim i As Short
         Dim isoVal As Double
         Dim deli(0) As Char
         Dim ws As String()

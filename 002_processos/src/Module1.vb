@@ -81,8 +81,6 @@ Module Module1
         Dim str As [String]
         Dim FormHelp As New FormHelp
         Dim i As Short
-        Dim lineSep() As Char = {ControlChars.Cr}
-        Dim lines() As String
         Dim sr As System.IO.StreamReader
         Try
             sr = System.IO.File.OpenText(System.IO.Directory.GetCurrentDirectory() & fileName)
