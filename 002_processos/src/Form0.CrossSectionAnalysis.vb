@@ -296,13 +296,13 @@ Partial Public Class Form0
 
         For cor = 0 To nLinhas - 1
             myPath = New GraphicsPath()
-            ' Columns 1 and 2 of Linhas are 1-based node numbers into X and Y.
-            nx = X(Linhas(cor, 1) - 1)
-            ny = Y(Linhas(cor, 1) - 1)
+            ' The NodeI and NodeJ columns of Linhas are 1-based node numbers into X and Y.
+            nx = X(Linhas(cor, NodeI) - 1)
+            ny = Y(Linhas(cor, NodeI) - 1)
             ' Y is flipped against YMax because screen y grows downward.
             ny = YMax - ny
-            Lag2X = X(Linhas(cor, 2) - 1)
-            Lag2Y = YMax - Y(Linhas(cor, 2) - 1)
+            Lag2X = X(Linhas(cor, NodeJ) - 1)
+            Lag2Y = YMax - Y(Linhas(cor, NodeJ) - 1)
 
             myPath.AddLine(New Drawing.PointF(nx, ny), New Drawing.PointF(Lag2X, Lag2Y))
             myPathArray(cor) = myPath
@@ -338,7 +338,7 @@ Partial Public Class Form0
         For i = 0 To nLinhas - 1
             ' TickLst must be sorted and hold every value in column 6 of Linhas for these widths
             ' to come out positive.
-            cor = (TickLst.BinarySearch(Linhas(i, 6)) + 1) * 2
+            cor = (TickLst.BinarySearch(Linhas(i, Tick)) + 1) * 2
             Plag1 = New Pen(Color.Gold, cor)
             g.DrawPath(Plag1, myPathArray(i))
         Next
@@ -441,7 +441,7 @@ Partial Public Class Form0
         frm = New FormMatriz()
         ' Each matrix is taken as a block of nt lines after a 14-line header. Example: nt=6,
         ' matrix 2 starts at 26. FormMatriz reads PosMat and NomeMat through the shared fields.
-        PosMat = 14 + nt * mat
+        PosMat = IndMat + nt * mat
         NomeMat = nome
         frm.ShowDialog()
 

@@ -176,7 +176,7 @@ Public Class Form2
 
     Public Sub VerMat(ByVal mat As Short, ByVal nome As String)
         Dim FMat As New FormMatriz
-        PosMat = CShort(14 + nt * mat)
+        PosMat = CShort(IndMat + nt * mat)
         NomeMat = nome
         FMat.ShowDialog()
     End Sub

@@ -129,11 +129,11 @@ Partial Public Class FormOut2D
         For i = 0 To Form0.nLinhas - 1
             ElPath = New System.Drawing.Drawing2D.GraphicsPath
             ' Linhas columns 1 and 2 hold 1-based node numbers.
-            xix = Form0.X(CInt(Form0.Linhas(i, 1) - 1))
+            xix = Form0.X(CInt(Form0.Linhas(i, Form0.NodeI) - 1))
             ' Flipped because screen y grows downward.
-            yix = Yimax - Form0.Y(CInt(Form0.Linhas(i, 1) - 1))
-            xax = Form0.X(CInt(Form0.Linhas(i, 2) - 1))
-            yax = Yimax - Form0.Y(CInt(Form0.Linhas(i, 2) - 1))
+            yix = Yimax - Form0.Y(CInt(Form0.Linhas(i, Form0.NodeI) - 1))
+            xax = Form0.X(CInt(Form0.Linhas(i, Form0.NodeJ) - 1))
+            yax = Yimax - Form0.Y(CInt(Form0.Linhas(i, Form0.NodeJ) - 1))
             ElPath.AddLine(New PointF(xix, yix), New PointF(xax, yax))
             Elempath(i) = ElPath
         Next
@@ -166,7 +166,7 @@ Partial Public Class FormOut2D
 
         For i = 0 To Form0.nLinhas - 1
             ' Width is (rank + 1) * 2, so sorted values {-3, 0, 5} draw at 2, 4 and 6.
-            w = (Form0.TickLst.BinarySearch(Form0.Linhas(i, 6)) + 1) * 2
+            w = (Form0.TickLst.BinarySearch(Form0.Linhas(i, Form0.Tick)) + 1) * 2
             oGrafico.DrawPath(New Pen(Color.Gold, w), Elempath(i))
         Next
         For i = 0 To (Def.GetLength(0) - 1) / 2 - 1
