@@ -324,7 +324,7 @@ Partial Public Class Form0
 
         Catch ex As Exception
             ' On a read failure, Out3 and dof keep their previous values.
-            MsgBox("Error, can't read output files", 16)
+            MsgBox("Error, can't read output files", MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -434,7 +434,7 @@ Partial Public Class Form0
 
         Else
             LeLength = False
-            MsgBox("Insert at least two member lengths.", 64)
+            MsgBox("Insert at least two member lengths.", MsgBoxStyle.Information)
             tbLength.Focus()
         End If
         ' Lengths is rebuilt even when validation fails, so earlier lengths are discarded.
@@ -446,7 +446,7 @@ Partial Public Class Form0
         Catch ex As Exception
             ' Entries parsed before the failing one stay stored in Lengths.
             LeLength = False
-            MsgBox("All lengths must be a real number", 48)
+            MsgBox("All lengths must be a real number", MsgBoxStyle.Exclamation)
             tbLength.Focus()
         End Try
     End Function

@@ -14,17 +14,17 @@ Public Class FormNumericMy
 
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' Checks stop at the first non-numeric box, which gets focus; DialogResult stays unset, so
-        ' the dialog stays open. Style 48 is the exclamation icon.
+        ' the dialog stays open.
         If Not IsNumeric(tbMy_1.Text) Then
-            MsgBox("Please, My1 must be a number!", 48) : tbMy_1.Focus() : Exit Sub
+            MsgBox("Please, My1 must be a number!", MsgBoxStyle.Exclamation) : tbMy_1.Focus() : Exit Sub
         ElseIf Not IsNumeric(tbPy.Text) Then
-            MsgBox("Please, py must be a number!", 48) : tbPy.Focus() : Exit Sub
+            MsgBox("Please, py must be a number!", MsgBoxStyle.Exclamation) : tbPy.Focus() : Exit Sub
         ElseIf Not IsNumeric(tbQy.Text) Then
-            MsgBox("Please, Qy must be a number!", 48) : tbQy.Focus() : Exit Sub
+            MsgBox("Please, Qy must be a number!", MsgBoxStyle.Exclamation) : tbQy.Focus() : Exit Sub
         ElseIf Not IsNumeric(tbA.Text) Then
-            MsgBox("Please, A must be a number!", 48) : tbA.Focus() : Exit Sub
+            MsgBox("Please, A must be a number!", MsgBoxStyle.Exclamation) : tbA.Focus() : Exit Sub
         ElseIf Not IsNumeric(tbMy2.Text) Then
-            MsgBox("Please, My2 must be a number!", 48) : tbMy2.Focus() : Exit Sub
+            MsgBox("Please, My2 must be a number!", MsgBoxStyle.Exclamation) : tbMy2.Focus() : Exit Sub
         End If
 
         ' CDbl parses in the current culture; dots are first turned into its decimal mark, so a

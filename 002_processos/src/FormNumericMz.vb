@@ -22,19 +22,19 @@ Public Class FormNumericMz
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         'Validation
         If Not IsNumeric(tbMz1.Text) Then
-            MsgBox("Please, Mz1 must be a number!", 48)
+            MsgBox("Please, Mz1 must be a number!", MsgBoxStyle.Exclamation)
             tbMz1.Focus()
         ElseIf Not IsNumeric(tbPz.Text) Then
-            MsgBox("Please, pz must be a number!", 48)
+            MsgBox("Please, pz must be a number!", MsgBoxStyle.Exclamation)
             tbPz.Focus()
         ElseIf Not IsNumeric(tbQz.Text) Then
-            MsgBox("Please, Qz must be a number!", 48)
+            MsgBox("Please, Qz must be a number!", MsgBoxStyle.Exclamation)
             tbQz.Focus()
         ElseIf Not IsNumeric(tbA.Text) Then
-            MsgBox("Please, A must be a number!", 48)
+            MsgBox("Please, A must be a number!", MsgBoxStyle.Exclamation)
             tbA.Focus()
         ElseIf Not IsNumeric(tbMz2.Text) Then
-            MsgBox("Please, Mz2 must be a number!", 48)
+            MsgBox("Please, Mz2 must be a number!", MsgBoxStyle.Exclamation)
             tbMz2.Focus()
         Else
             ' Dots become the culture's decimal mark first, so input like the default "0.0"

@@ -28,28 +28,28 @@ Public Class FormTempZ
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If tbbw.Text = "" Or Not IsNumeric(tbbw.Text) Then
-            MsgBox("Please, enter the numeric value of bw", 48)
+            MsgBox("Please, enter the numeric value of bw", MsgBoxStyle.Exclamation)
             tbbw.Focus()
         ElseIf tbinw.Text = "" Or Not IsNumeric(tbinw.Text) Then
-            MsgBox("Please, enter the numeric value of bw", 48)
+            MsgBox("Please, enter the numeric value of bw", MsgBoxStyle.Exclamation)
             tbinw.Focus()
         ElseIf tbbf.Text = "" Or Not IsNumeric(tbbf.Text) Then
-            MsgBox("Please, enter the numeric value of bf", 48)
+            MsgBox("Please, enter the numeric value of bf", MsgBoxStyle.Exclamation)
             tbbf.Focus()
         ElseIf tbinf.Text = "" Or Not IsNumeric(tbinf.Text) Then
-            MsgBox("Please, enter the numeric value of bf", 48)
+            MsgBox("Please, enter the numeric value of bf", MsgBoxStyle.Exclamation)
             tbinf.Focus()
         ElseIf tbbl.Text = "" Or Not IsNumeric(tbbl.Text) Then
-            MsgBox("Please, enter the numeric value of bl", 48)
+            MsgBox("Please, enter the numeric value of bl", MsgBoxStyle.Exclamation)
             tbbl.Focus()
         ElseIf tbinl.Text = "" Or Not IsNumeric(tbinl.Text) Then
-            MsgBox("Please, enter the nuneric value of bl", 48)
+            MsgBox("Please, enter the nuneric value of bl", MsgBoxStyle.Exclamation)
             tbinl.Focus()
         ElseIf tbt.Text = "" Or Not IsNumeric(tbt.Text) Then
-            MsgBox("Please, enter the numeric value of thickness", 48)
+            MsgBox("Please, enter the numeric value of thickness", MsgBoxStyle.Exclamation)
             tbt.Focus()
         ElseIf tbTeta.Text = "" Or Not IsNumeric(tbTeta.Text) Then
-            MsgBox("Please, enter the numeric value of theta", 48)
+            MsgBox("Please, enter the numeric value of theta", MsgBoxStyle.Exclamation)
             tbTeta.Focus()
         Else
             Try
@@ -68,7 +68,7 @@ Public Class FormTempZ
                 ' after OK.
                 Me.DialogResult = DialogResult.OK
             Catch ex As Exception
-                MsgBox("Error, please verify all inputs", 16)
+                MsgBox("Error, please verify all inputs", MsgBoxStyle.Critical)
             End Try
         End If
     End Sub
