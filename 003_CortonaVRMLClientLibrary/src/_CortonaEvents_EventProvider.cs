@@ -33,12 +33,10 @@ namespace CortonaVRMLClientLibrary
 		/// </summary>
 		private void  Init()
 		{
-			UCOMIConnectionPoint tmp = null;
-			// Interface ID of the outgoing event interface. Its bytes must match the viewer's type
-			// library exactly, or FindConnectionPoint cannot find it.
-			Guid g = new System.Guid(new byte[]{(byte) 0xB0, (byte) 0xAB, (byte) 0xB8, (byte) 0xFD, (byte) 0x62, (byte) 0x43, (byte) 0xD3, (byte) 0x11, (byte) 0x9D, (byte) 0x7C, (byte) 0x00, (byte) 0xA0, (byte) 0x24, (byte) 0x7A, (byte) 0x5F, (byte) 0x3F});
-			m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-			m_ConnectionPoint = tmp;
+			// Interface ID of the outgoing event interface, as _CortonaEvents declares it. It must
+			// match the viewer's type library exactly, or FindConnectionPoint cannot find it.
+			Guid g = typeof(_CortonaEvents).GUID;
+			m_ConnectionPointContainer.FindConnectionPoint(ref g, out m_ConnectionPoint);
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		
@@ -56,12 +54,10 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
 				// Advise happens before the handler is stored and the sink is listed. If Advise
 				// throws, nothing is added to the list, and remove never sees a sink without a
 				// valid cookie.
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				// Only this one delegate slot is set on this sink. The other event slots stay
 				// null, which is why the remove methods check for null before comparing.
 				sinkHelper.m_OnMouseWheelDelegate = handler;
@@ -95,7 +91,7 @@ namespace CortonaVRMLClientLibrary
 						// Delegate.Equals matches on the same target object and method, not on
 						// reference identity. A new delegate built over the same method therefore
 						// still finds its sink.
-						if (tmp.m_OnMouseWheelDelegate != null && ((System.Delegate) tmp.m_OnMouseWheelDelegate).Equals(handler))
+						if (tmp.m_OnMouseWheelDelegate != null && tmp.m_OnMouseWheelDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							// Unadvise runs while the connection point is still held, using the
@@ -140,9 +136,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnCameraMoveDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -168,7 +162,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnCameraMoveDelegate != null && ((System.Delegate) tmp.m_OnCameraMoveDelegate).Equals(handler))
+						if (tmp.m_OnCameraMoveDelegate != null && tmp.m_OnCameraMoveDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -203,9 +197,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnKeyUpDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -230,7 +222,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnKeyUpDelegate != null && ((System.Delegate) tmp.m_OnKeyUpDelegate).Equals(handler))
+						if (tmp.m_OnKeyUpDelegate != null && tmp.m_OnKeyUpDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -265,9 +257,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnKeyDownDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -292,7 +282,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnKeyDownDelegate != null && ((System.Delegate) tmp.m_OnKeyDownDelegate).Equals(handler))
+						if (tmp.m_OnKeyDownDelegate != null && tmp.m_OnKeyDownDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -327,9 +317,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnFrameRateMeasuredDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -354,7 +342,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnFrameRateMeasuredDelegate != null && ((System.Delegate) tmp.m_OnFrameRateMeasuredDelegate).Equals(handler))
+						if (tmp.m_OnFrameRateMeasuredDelegate != null && tmp.m_OnFrameRateMeasuredDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -389,9 +377,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnDropDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -416,7 +402,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnDropDelegate != null && ((System.Delegate) tmp.m_OnDropDelegate).Equals(handler))
+						if (tmp.m_OnDropDelegate != null && tmp.m_OnDropDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -451,9 +437,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnDragDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -478,7 +462,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnDragDelegate != null && ((System.Delegate) tmp.m_OnDragDelegate).Equals(handler))
+						if (tmp.m_OnDragDelegate != null && tmp.m_OnDragDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -513,9 +497,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnSceneUnloadedDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -540,7 +522,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnSceneUnloadedDelegate != null && ((System.Delegate) tmp.m_OnSceneUnloadedDelegate).Equals(handler))
+						if (tmp.m_OnSceneUnloadedDelegate != null && tmp.m_OnSceneUnloadedDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -575,9 +557,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnAnchorDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -602,7 +582,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnAnchorDelegate != null && ((System.Delegate) tmp.m_OnAnchorDelegate).Equals(handler))
+						if (tmp.m_OnAnchorDelegate != null && tmp.m_OnAnchorDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -637,9 +617,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnSceneLoadedDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -664,7 +642,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnSceneLoadedDelegate != null && ((System.Delegate) tmp.m_OnSceneLoadedDelegate).Equals(handler))
+						if (tmp.m_OnSceneLoadedDelegate != null && tmp.m_OnSceneLoadedDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -699,9 +677,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnEventOutDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -726,7 +702,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnEventOutDelegate != null && ((System.Delegate) tmp.m_OnEventOutDelegate).Equals(handler))
+						if (tmp.m_OnEventOutDelegate != null && tmp.m_OnEventOutDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -761,9 +737,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnMouseOutDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -788,7 +762,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnMouseOutDelegate != null && ((System.Delegate) tmp.m_OnMouseOutDelegate).Equals(handler))
+						if (tmp.m_OnMouseOutDelegate != null && tmp.m_OnMouseOutDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -823,9 +797,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_OnMouseEnterDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -850,7 +822,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_OnMouseEnterDelegate != null && ((System.Delegate) tmp.m_OnMouseEnterDelegate).Equals(handler))
+						if (tmp.m_OnMouseEnterDelegate != null && tmp.m_OnMouseEnterDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -885,9 +857,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_MouseUpDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -912,7 +882,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_MouseUpDelegate != null && ((System.Delegate) tmp.m_MouseUpDelegate).Equals(handler))
+						if (tmp.m_MouseUpDelegate != null && tmp.m_MouseUpDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -947,9 +917,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_MouseDownDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -974,7 +942,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_MouseDownDelegate != null && ((System.Delegate) tmp.m_MouseDownDelegate).Equals(handler))
+						if (tmp.m_MouseDownDelegate != null && tmp.m_MouseDownDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -1009,9 +977,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_MouseMoveDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -1036,7 +1002,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_MouseMoveDelegate != null && ((System.Delegate) tmp.m_MouseMoveDelegate).Equals(handler))
+						if (tmp.m_MouseMoveDelegate != null && tmp.m_MouseMoveDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -1071,9 +1037,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_DblClickDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -1098,7 +1062,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_DblClickDelegate != null && ((System.Delegate) tmp.m_DblClickDelegate).Equals(handler))
+						if (tmp.m_DblClickDelegate != null && tmp.m_DblClickDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
@@ -1133,9 +1097,7 @@ namespace CortonaVRMLClientLibrary
 					Init();
 				}
 				_CortonaEvents_SinkHelper sinkHelper = new _CortonaEvents_SinkHelper();
-				int cookie = 0;
-				m_ConnectionPoint.Advise(sinkHelper, out cookie);
-				sinkHelper.m_dwCookie = cookie;
+				m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 				sinkHelper.m_ClickDelegate = handler;
 				m_aEventSinkHelpers.Add(sinkHelper);
 			}
@@ -1160,7 +1122,7 @@ namespace CortonaVRMLClientLibrary
 					do 
 					{
 						_CortonaEvents_SinkHelper tmp = (_CortonaEvents_SinkHelper) m_aEventSinkHelpers[index];
-						if (tmp.m_ClickDelegate != null && ((System.Delegate) tmp.m_ClickDelegate).Equals(handler))
+						if (tmp.m_ClickDelegate != null && tmp.m_ClickDelegate.Equals(handler))
 						{
 							m_aEventSinkHelpers.RemoveAt(index);
 							m_ConnectionPoint.Unadvise(tmp.m_dwCookie);

@@ -3,8 +3,8 @@ namespace CortonaVRMLClientLibrary {
     
     
     /// <summary>
-    ///Eventsinkklasse ermöglicht das Auslösen von Ereignissen
-    ///</summary>
+    /// Event sink that the viewer calls to raise its events.
+    /// </summary>
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public sealed class _CortonaEvents_SinkHelper : _CortonaEvents {
         
