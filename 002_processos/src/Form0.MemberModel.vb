@@ -1,10 +1,6 @@
 Imports System.Drawing.Drawing2D
 
-
 Partial Public Class Form0
-    '---------------------------------------
-    '----------------
-
     '------------------------------------------------------------------
     '------imagem retangular alongada
     '------------------------------------------------------------------
@@ -26,7 +22,6 @@ Partial Public Class Form0
         Dim corFigura As New Color
         Dim font_im As New Font("Arial", 16)
 
-        '-----novos
         Dim LimsAux(4) As Double
         Dim FigsLSTaux As ArrayList
         Dim figura(,) As Double
