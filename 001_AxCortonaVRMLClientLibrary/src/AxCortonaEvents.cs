@@ -328,44 +328,37 @@ namespace AxCortonaVRMLClientLibrary {
         /// </summary>
         public virtual void OnMouseWheel(short button, short shift, int x, int y, short delta)
         {
-            _CortonaEvents_OnMouseWheelEvent e = new _CortonaEvents_OnMouseWheelEvent(button, shift, x, y, delta);
-            parent.RaiseOnOnMouseWheel(parent, e);
+            parent.RaiseOnOnMouseWheel(parent, new _CortonaEvents_OnMouseWheelEvent(button, shift, x, y, delta));
         }
 
         public virtual void OnCameraMove(int flags)
         {
-            _CortonaEvents_OnCameraMoveEvent e = new _CortonaEvents_OnCameraMoveEvent(flags);
-            parent.RaiseOnOnCameraMove(parent, e);
+            parent.RaiseOnOnCameraMove(parent, new _CortonaEvents_OnCameraMoveEvent(flags));
         }
 
         public virtual void OnKeyUp(short key, short shift)
         {
-            _CortonaEvents_OnKeyUpEvent e = new _CortonaEvents_OnKeyUpEvent(key, shift);
-            parent.RaiseOnOnKeyUp(parent, e);
+            parent.RaiseOnOnKeyUp(parent, new _CortonaEvents_OnKeyUpEvent(key, shift));
         }
 
         public virtual void OnKeyDown(short key, short shift)
         {
-            _CortonaEvents_OnKeyDownEvent e = new _CortonaEvents_OnKeyDownEvent(key, shift);
-            parent.RaiseOnOnKeyDown(parent, e);
+            parent.RaiseOnOnKeyDown(parent, new _CortonaEvents_OnKeyDownEvent(key, shift));
         }
 
         public virtual void OnFrameRateMeasured(float fps)
         {
-            _CortonaEvents_OnFrameRateMeasuredEvent e = new _CortonaEvents_OnFrameRateMeasuredEvent(fps);
-            parent.RaiseOnOnFrameRateMeasured(parent, e);
+            parent.RaiseOnOnFrameRateMeasured(parent, new _CortonaEvents_OnFrameRateMeasuredEvent(fps));
         }
 
         public virtual void OnDrop(string url, short button, short shift, int x, int y)
         {
-            _CortonaEvents_OnDropEvent e = new _CortonaEvents_OnDropEvent(url, button, shift, x, y);
-            parent.RaiseOnOnDrop(parent, e);
+            parent.RaiseOnOnDrop(parent, new _CortonaEvents_OnDropEvent(url, button, shift, x, y));
         }
 
         public virtual void OnDrag(string url, short button, short shift, int x, int y)
         {
-            _CortonaEvents_OnDragEvent e = new _CortonaEvents_OnDragEvent(url, button, shift, x, y);
-            parent.RaiseOnOnDrag(parent, e);
+            parent.RaiseOnOnDrag(parent, new _CortonaEvents_OnDragEvent(url, button, shift, x, y));
         }
 
         /// <summary>
@@ -374,38 +367,32 @@ namespace AxCortonaVRMLClientLibrary {
         /// </summary>
         public virtual void OnSceneUnloaded()
         {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnSceneUnloaded(parent, e);
+            parent.RaiseOnOnSceneUnloaded(parent, new System.EventArgs());
         }
 
         public virtual void OnAnchor(string url, string parameter, string description, string name)
         {
-            _CortonaEvents_OnAnchorEvent e = new _CortonaEvents_OnAnchorEvent(url, parameter, description, name);
-            parent.RaiseOnOnAnchor(parent, e);
+            parent.RaiseOnOnAnchor(parent, new _CortonaEvents_OnAnchorEvent(url, parameter, description, name));
         }
 
         public virtual void OnSceneLoaded(bool success)
         {
-            _CortonaEvents_OnSceneLoadedEvent e = new _CortonaEvents_OnSceneLoadedEvent(success);
-            parent.RaiseOnOnSceneLoaded(parent, e);
+            parent.RaiseOnOnSceneLoaded(parent, new _CortonaEvents_OnSceneLoadedEvent(success));
         }
 
         public virtual void OnEventOut(object value, string nodeName, string eventOutName, double timeStamp)
         {
-            _CortonaEvents_OnEventOutEvent e = new _CortonaEvents_OnEventOutEvent(value, nodeName, eventOutName, timeStamp);
-            parent.RaiseOnOnEventOut(parent, e);
+            parent.RaiseOnOnEventOut(parent, new _CortonaEvents_OnEventOutEvent(value, nodeName, eventOutName, timeStamp));
         }
 
         public virtual void OnMouseOut()
         {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnMouseOut(parent, e);
+            parent.RaiseOnOnMouseOut(parent, new System.EventArgs());
         }
 
         public virtual void OnMouseEnter()
         {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnMouseEnter(parent, e);
+            parent.RaiseOnOnMouseEnter(parent, new System.EventArgs());
         }
 
         /// <summary>
@@ -414,26 +401,22 @@ namespace AxCortonaVRMLClientLibrary {
         /// </summary>
         public virtual void MouseUp(short button, short shift, int x, int y)
         {
-            _CortonaEvents_MouseUpEvent e = new _CortonaEvents_MouseUpEvent(button, shift, x, y);
-            parent.RaiseOnMouseUpEvent(parent, e);
+            parent.RaiseOnMouseUpEvent(parent, new _CortonaEvents_MouseUpEvent(button, shift, x, y));
         }
 
         public virtual void MouseDown(short button, short shift, int x, int y)
         {
-            _CortonaEvents_MouseDownEvent e = new _CortonaEvents_MouseDownEvent(button, shift, x, y);
-            parent.RaiseOnMouseDownEvent(parent, e);
+            parent.RaiseOnMouseDownEvent(parent, new _CortonaEvents_MouseDownEvent(button, shift, x, y));
         }
 
         public virtual void MouseMove(short button, short shift, int x, int y)
         {
-            _CortonaEvents_MouseMoveEvent e = new _CortonaEvents_MouseMoveEvent(button, shift, x, y);
-            parent.RaiseOnMouseMoveEvent(parent, e);
+            parent.RaiseOnMouseMoveEvent(parent, new _CortonaEvents_MouseMoveEvent(button, shift, x, y));
         }
 
         public virtual void DblClick()
         {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnDblClick(parent, e);
+            parent.RaiseOnDblClick(parent, new System.EventArgs());
         }
 
         /// <summary>
@@ -442,8 +425,7 @@ namespace AxCortonaVRMLClientLibrary {
         /// </summary>
         public virtual void Click()
         {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnClickEvent(parent, e);
+            parent.RaiseOnClickEvent(parent, new System.EventArgs());
         }
 
     }
